@@ -1,0 +1,564 @@
+Imports MySql.Data.MySqlClient
+
+Partial Public Class FormMainOlympicLog
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Almost every control is enabled only while a file is selected. Saving also needs both marks
+    ''' to differ from DefaultMarkTime, and update or delete need a loaded record, shown by lblID
+    ''' not reading "...". Any exception here, including one from a Nothing SelectedFile, is shown
+    ''' instead of being thrown.
+    ''' </summary>
+    Private Sub EnableButtons()
+        Try
+            btnLoad.Enabled = (SelectedFile.Length > 0) Or (DiskName <> String.Empty)
+            ButtonSaveNext.Enabled = (SelectedFile.Length > 0) And (txtMarkIn.Text <> DefaultMarkTime) And (txtMarkOut.Text <> DefaultMarkTime)
+            ButtonSaveHoldNext.Enabled = ButtonSaveNext.Enabled
+
+            btnLoadDefaults.Enabled = ButtonSaveNext.Enabled
+            ButtonUpdate.Enabled = (SelectedFile.Length > 0) And (lblID.Text <> "...")
+            ButtonDelete.Enabled = (SelectedFile.Length > 0) And (lblID.Text <> "...")
+            ButtonClear.Enabled = (SelectedFile.Length > 0)
+
+            btnMarkIn.Enabled = (SelectedFile.Length > 0)
+            btnMarkOut.Enabled = (SelectedFile.Length > 0)
+
+            btnGotoMarkIn.Enabled = (SelectedFile.Length > 0)
+            btnAddFrame.Enabled = (SelectedFile.Length > 0)
+            btnSubstractFrameMarkIn.Enabled = (SelectedFile.Length > 0)
+            btnSubstractFrameMarkOut.Enabled = (SelectedFile.Length > 0)
+            btnAddFrameMarkOut.Enabled = (SelectedFile.Length > 0)
+            btnGotoMarkOut.Enabled = (SelectedFile.Length > 0)
+
+            btnSaveClipName.Enabled = (SelectedFile.Length > 0) And Mode = EditMode.Edit And ClipName = String.Empty
+
+            cbxLocation.Enabled = (SelectedFile.Length > 0)
+            cbxScene.Enabled = (SelectedFile.Length > 0)
+
+            cbxRecordType.Enabled = (SelectedFile.Length > 0)
+
+            cbxEpisode.Enabled = (SelectedFile.Length > 0)
+            cbxDay.Enabled = (SelectedFile.Length > 0)
+
+            TextBoxRecordNumber.Enabled = (SelectedFile.Length > 0)
+            rbLog.Enabled = (SelectedFile.Length > 0)
+            rbEdit.Enabled = (SelectedFile.Length > 0)
+
+            For Each ctrl As Control In PanelCandidates.Controls
+                If TypeOf (ctrl) Is CheckBox Then
+                    ctrl.Enabled = (SelectedFile.Length > 0)
+                End If
+            Next
+
+            rtbExtendedDescription.Enabled = (SelectedFile.Length > 0)
+            ' The sticker disk name can only be typed in Edit mode and only while DiskName is
+            ' empty.
+            TextBoxDiskName.Enabled = (SelectedFile.Length > 0) And Mode = EditMode.Edit And DiskName = String.Empty
+            btnStop.Enabled = (SelectedFile.Length > 0)
+            buttonFastReverse.Enabled = (SelectedFile.Length > 0)
+            buttonRewind.Enabled = (SelectedFile.Length > 0)
+            btnBack5sec.Enabled = (SelectedFile.Length > 0)
+            buttonPlay.Enabled = (SelectedFile.Length > 0)
+            btnForwardTimes3.Enabled = (SelectedFile.Length > 0)
+            buttonFastForward.Enabled = (SelectedFile.Length > 0)
+            TextBoxClipName.Enabled = (SelectedFile.Length > 0)
+            btnSaveClipName.Visible = False
+
+        Catch ex As Exception
+            MessageBox.Show(String.Concat("Spotter exception (EnableButtons): ", Environment.NewLine, ex.Message, Environment.NewLine, ex.InnerException))
+        End Try
+
+    End Sub
+
+    Private Sub InsertTimeCode()
+        If SelectedFile.Length > 0 Then
+            Cursor = Cursors.WaitCursor
+            Dim InOutTime As String = timeCodeInstance.substractTimeCodes(txtMarkOut.Text, txtMarkIn.Text, 25, timeCodeFormat.asTimeCode)
+            ' Connect with the database
+            Dim myConnection As New MySqlConnection
+            Dim myCommand As New MySqlCommand
+            myConnection.ConnectionString = DatabaseConnectionString
+            myCommand.Connection = myConnection
+            myCommand.CommandText = "INSERT INTO tblspotinfo(diskname, disktype, filename, timemarkin, timemarkout, timestart, end, location, episode, shootingday, scenedescription, recordtype, timecode, duration, inouttime, username, clipname, stickerdiskname, kandidaat1, kandidaat2, kandidaat3, kandidaat4, kandidaat5, kandidaat6, kandidaat7, kandidaat8, kandidaat9, kandidaat10, kandidaat11, kandidaat12, kandidaat13, kandidaat14, kandidaat15, kandidaat16, extendeddescription, thumbnail)VALUES(?diskName, ?disktype, ?fileName, ?timeMarkIn, ?timeMarkOut, ?timestart, ?end, ?location, ?episode, ?shootingday, ?scenedescription, ?recordType, ?timecode, ?duration, ?inouttime, ?username, ?clipname, ?stickerdiskname, ?kandidaat1, ?kandidaat2, ?kandidaat3, ?kandidaat4, ?kandidaat5, ?kandidaat6, ?kandidaat7, ?kandidaat8, ?kandidaat9, ?kandidaat10, ?kandidaat11, ?kandidaat12, ?kandidaat13, ?kandidaat14, ?kandidaat15, ?kandidaat16, ?extendeddescription, ?thumbnail)"
+            ' The disk name is only the first character of the drive text, lowercased, so "E:\" is
+            ' stored as "e". An empty drive text makes Substring throw here, before the Try below,
+            ' so nothing is written.
+            myCommand.Parameters.Add("?diskname", cbxDrives.Text.ToLower.Substring(0, 1))
+            myCommand.Parameters.Add("?disktype", DiskType.Trim)
+            myCommand.Parameters.Add("?fileName", txtSelectedClip.Text.Trim)
+            myCommand.Parameters.Add("?timeMarkIn", txtMarkIn.Text)
+            myCommand.Parameters.Add("?timeMarkOut", txtMarkOut.Text)
+            myCommand.Parameters.Add("?timestart", TimeStart)
+            myCommand.Parameters.Add("?end", TimeEnd)
+            myCommand.Parameters.Add("?location", cbxLocation.Text)
+            myCommand.Parameters.Add("?episode", cbxEpisode.Text.Trim)
+            myCommand.Parameters.Add("?shootingday", cbxDay.Text.Trim)
+            myCommand.Parameters.Add("?scenedescription", cbxScene.Text)
+            myCommand.Parameters.Add("?recordtype", cbxRecordType.Text)
+
+            ' Replace the single quote in the text by the double apostrophe to avoid the MySQL error on single ticks
+            If rtbExtendedDescription.Text.Trim = DefaultDescriptionText Then
+                ' An untouched description is stored as a single space instead of the placeholder
+                ' text.
+                myCommand.Parameters.Add("?extendeddescription", " ")
+            Else
+                myCommand.Parameters.Add("?extendedDescription", rtbExtendedDescription.Text.Replace("'", "''"))
+            End If
+
+            myCommand.Parameters.Add("?thumbnail", GetVideoThumbnail)
+            ' The timecode column gets the slider's current position at save time, not the mark in
+            ' position.
+            myCommand.Parameters.Add("?timecode", TrackBar.Value)
+            myCommand.Parameters.Add("?duration", Duration)
+            myCommand.Parameters.Add("?inouttime", InOutTime)
+            myCommand.Parameters.Add("?username", UserName)
+            If ClipName.Length > 0 Then
+                myCommand.Parameters.Add("?clipname", ClipName)
+            Else
+                myCommand.Parameters.Add("?clipname", String.Empty)
+            End If
+
+            If TextBoxDiskName.Text.Trim.Length = 0 Then
+                myCommand.Parameters.Add("?stickerdiskname", String.Empty)
+            Else
+                myCommand.Parameters.Add("?stickerdiskname", TextBoxDiskName.Text)
+            End If
+
+            ' Collect the candidates and write it to the database
+            If cbx1.Checked Then
+                ' Each of cbx1 to cbx16 is stored in the kandidaat column with the same number, as
+                ' "Ja" when checked and "Nee" otherwise.
+                myCommand.Parameters.Add("?kandidaat1", "Ja")
+            Else
+                myCommand.Parameters.Add("?kandidaat1", "Nee")
+            End If
+
+            If cbx2.Checked Then
+                myCommand.Parameters.Add("?kandidaat2", "Ja")
+            Else
+                myCommand.Parameters.Add("?kandidaat2", "Nee")
+            End If
+
+            If cbx3.Checked Then
+                myCommand.Parameters.Add("?kandidaat3", "Ja")
+            Else
+                myCommand.Parameters.Add("?kandidaat3", "Nee")
+            End If
+
+            If cbx4.Checked Then
+                myCommand.Parameters.Add("?kandidaat4", "Ja")
+            Else
+                myCommand.Parameters.Add("?kandidaat4", "Nee")
+            End If
+
+            If cbx5.Checked Then
+                myCommand.Parameters.Add("?kandidaat5", "Ja")
+            Else
+                myCommand.Parameters.Add("?kandidaat5", "Nee")
+            End If
+
+            If cbx6.Checked Then
+                myCommand.Parameters.Add("?kandidaat6", "Ja")
+            Else
+                myCommand.Parameters.Add("?kandidaat6", "Nee")
+            End If
+
+            If cbx7.Checked Then
+                myCommand.Parameters.Add("?kandidaat7", "Ja")
+            Else
+                myCommand.Parameters.Add("?kandidaat7", "Nee")
+            End If
+
+            If cbx8.Checked Then
+                myCommand.Parameters.Add("?kandidaat8", "Ja")
+            Else
+                myCommand.Parameters.Add("?kandidaat8", "Nee")
+            End If
+
+            If cbx9.Checked Then
+                myCommand.Parameters.Add("?kandidaat9", "Ja")
+            Else
+                myCommand.Parameters.Add("?kandidaat9", "Nee")
+            End If
+
+            If cbx10.Checked Then
+                myCommand.Parameters.Add("?kandidaat10", "Ja")
+            Else
+                myCommand.Parameters.Add("?kandidaat10", "Nee")
+            End If
+
+            If cbx11.Checked Then
+                myCommand.Parameters.Add("?kandidaat11", "Ja")
+            Else
+                myCommand.Parameters.Add("?kandidaat11", "Nee")
+            End If
+
+            If cbx12.Checked Then
+                myCommand.Parameters.Add("?kandidaat12", "Ja")
+            Else
+                myCommand.Parameters.Add("?kandidaat12", "Nee")
+            End If
+
+            If cbx13.Checked Then
+                myCommand.Parameters.Add("?kandidaat13", "Ja")
+            Else
+                myCommand.Parameters.Add("?kandidaat13", "Nee")
+            End If
+
+            If cbx14.Checked Then
+                myCommand.Parameters.Add("?kandidaat14", "Ja")
+            Else
+                myCommand.Parameters.Add("?kandidaat14", "Nee")
+            End If
+
+            If cbx15.Checked Then
+                myCommand.Parameters.Add("?kandidaat15", "Ja")
+            Else
+                myCommand.Parameters.Add("?kandidaat15", "Nee")
+            End If
+
+            If cbx16.Checked Then
+                myCommand.Parameters.Add("?kandidaat16", "Ja")
+            Else
+                myCommand.Parameters.Add("?kandidaat16", "Nee")
+            End If
+
+            ' Try to run the sql (to Update) the database
+            Try
+                myConnection.Open()
+                myCommand.ExecuteNonQuery()
+            Catch ex As MySqlException
+                MsgBox("There was an error updating the database: " & ex.Message, MsgBoxStyle.OkOnly)
+            Catch ex As SystemException
+                MessageBox.Show(ex.Message)
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            Finally
+                ' Close runs even when Open failed, and it also restores the cursor set at the
+                ' start.
+                myConnection.Close()
+                Cursor = Cursors.Default
+            End Try
+
+            ' The marks are reset whether or not the insert succeeded, because errors are only
+            ' shown and not rethrown, so a failed save also clears the marks.
+            txtMarkIn.Text = DefaultMarkTime
+            txtMarkIn.ForeColor = System.Drawing.Color.DarkGray
+            txtMarkOut.Text = DefaultMarkTime
+            txtMarkOut.ForeColor = System.Drawing.Color.DarkGray
+        End If
+    End Sub
+
+    Private Sub LoadRecordType()
+        ' Adds all records to the combobox
+        Cursor = Cursors.WaitCursor
+        cbxRecordType.Items.Clear()
+        ' The default entry is added first so that index 0 means nothing chosen. The save handlers
+        ' compare against DefaultRecordType, and the reset after a save selects index 0.
+        cbxRecordType.Items.Add(DefaultRecordType)
+
+        ' Instantiate the connection
+        Dim connection As New MySqlConnection
+        Try
+            connection.ConnectionString = DatabaseConnectionString
+            ' Select all record types to add to the combobox
+            Dim adapter As New MySqlDataAdapter("SELECT RecordType from tblRecordType order by RecordType asc", connection)
+            ' Use command builder to execute query and return data
+            Dim builder As New MySqlCommandBuilder(adapter)
+            ' Create data table
+            Dim dataTable As New DataTable
+            ' Fill opens and closes the connection itself. An empty table leaves only the default
+            ' entry.
+            adapter.Fill(dataTable)
+
+            If dataTable.Rows.Count > 0 Then
+                For Index As Integer = 0 To (dataTable.Rows.Count - 1)
+                    cbxRecordType.Items.Add(dataTable.Rows(Index)("RecordType"))
+                Next
+            End If
+
+        Catch ex As SystemException
+            MessageBox.Show(ex.Message)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        Finally
+            connection.Close()
+            Cursor = Cursors.Default
+        End Try
+    End Sub
+
+    Private Sub buttonPlay_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonPlay.Click
+        If SelectedFile <> String.Empty Then
+            Cursor = Cursors.WaitCursor
+            ' The play state is kept in the button caption, which toggles between Play and Pause.
+            If buttonPlay.Text = "Play" Then
+                quickTimePlayer.Movie.Play()
+                textBoxLoadedFile.Text = quickTimePlayer.URL
+                ' The timer runs only while the clip plays and is stopped on pause and stop.
+                Me.Timer.Enabled = True
+                buttonPlay.Text = "Pause"
+
+            ElseIf buttonPlay.Text = "Pause" Then
+                quickTimePlayer.Movie.Pause()
+                buttonPlay.Text = "Play"
+                Me.Timer.Enabled = False
+            End If
+            Cursor = Cursors.Default
+        End If
+
+    End Sub
+
+    Private Sub buttonPause_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+    Private Sub btnStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
+        If SelectedFile <> String.Empty Then
+            quickTimePlayer.Movie.Stop()
+            Me.Timer.Enabled = False
+        End If
+    End Sub
+
+    Private Sub buttonFastForward_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonFastForward.Click
+        If SelectedFile <> String.Empty Then
+            quickTimePlayer.Movie.Play(4)
+        End If
+    End Sub
+
+    Private Sub btnForwardTimes3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnForwardTimes3.Click
+        If SelectedFile <> String.Empty Then
+            quickTimePlayer.Movie.Play(3)
+        End If
+    End Sub
+
+    Private Sub TrackBar_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar.ValueChanged
+        ' Not used
+    End Sub
+
+    Private Sub btnNextRecord_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNextRecord.Click
+        If DatasetIndex < (dataTableSpotInfo.Rows.Count - 1) Then
+            ' Get the datasetindex out of the recordnumber
+            Dim RecordArray() = TextBoxRecordNumber.Text.Split("/")
+            ' Set the dataSetIndex to the first part of it (the actual record number)
+            DatasetIndex = RecordArray(0) + 1
+
+            ' Fill the fields with the next record
+            Dim spotID As Integer = Convert.ToInt16(Me.ListViewSpots.Items(DatasetIndex).SubItems(5).Text)
+            FillSpotDatarows(spotID, DatasetIndex + 1)
+
+        Else
+            ' At the last row the index is parked at the row count and no record is loaded.
+            DatasetIndex = dataTableSpotInfo.Rows.Count
+        End If
+
+        EnableButtons()
+    End Sub
+
+    Private Sub btnPreviousRecord_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPreviousRecord.Click
+        If SelectedFile.Length > 0 Then
+            If DatasetIndex >= 0 Then
+                ' Get the datasetindex out of the recordnumber
+                Dim RecordArray() = TextBoxRecordNumber.Text.Split("/")
+                ' Set the dataSetIndex to the first part of it (the actual record number)
+                DatasetIndex = RecordArray(0) - 1
+                ' This keeps the index from going negative, so stepping back from the first record
+                ' reloads the first record.
+                If DatasetIndex < 0 Then
+                    DatasetIndex = 0
+                End If
+                ' Fill the fields with the previous record
+                Dim spotID As Integer = Convert.ToInt16(Me.ListViewSpots.Items(DatasetIndex).SubItems(5).Text)
+                FillSpotDatarows(spotID, DatasetIndex + 1)
+
+            Else
+                DatasetIndex = 1
+            End If
+
+        End If
+        EnableButtons()
+    End Sub
+
+    Private Sub ButtonSaveNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSaveNext.Click
+        If SelectedFile.Length > 0 Then
+            Cursor = Cursors.WaitCursor
+            ' Saving is refused while the clip name or any master data field still holds its
+            ' default text, or while either mark is unset.
+            If TextBoxClipName.Text = DefaultClipNameText Or TextBoxClipName.Text.Length = 0 Or txtMarkIn.Text = DefaultMarkTime Or txtMarkOut.Text = DefaultMarkTime Or cbxLocation.Text = DefaultLocation Or cbxScene.Text = DefaultScene Or cbxRecordType.Text = DefaultRecordType Or cbxEpisode.Text = DefaultEpisode Or cbxDay.Text = DefaultDay Then
+                MessageBox.Show("The clipname, or one or more masterdata fields are empty", " Field empty", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Else
+                ' First write timecodes and data
+                InsertTimeCode()
+                defaultData.Update(cbxLocation.Text, cbxScene.Text, cbxRecordType.Text, cbxEpisode.Text, cbxDay.Text, TextBoxClipName.Text, cbx1.Checked, cbx2.Checked, cbx3.Checked, cbx4.Checked, _
+                                    cbx5.Checked, cbx6.Checked, cbx7.Checked, cbx8.Checked, cbx9.Checked, cbx10.Checked, cbx11.Checked, cbx12.Checked, cbx13.Checked, cbx14.Checked, _
+                                    cbx15.Checked, cbx16.Checked)
+
+                'Refresh the dataset
+                RefreshDataset(DiskName, System.IO.Path.GetFileName(SelectedFile))
+                ' Then load the defaults
+                cbxLocation.SelectedIndex = 0
+                ' Index 0 of each combo box is its default entry, so the next segment starts with
+                ' nothing chosen.
+                cbxScene.SelectedIndex = 0
+                cbxRecordType.SelectedIndex = 0
+                TextBoxClipName.Text = DefaultClipNameText
+                cbxEpisode.SelectedIndex = 0
+                cbxDay.SelectedIndex = 0
+                txtMarkIn.Text = DefaultMarkTime
+                txtMarkIn.ForeColor = System.Drawing.Color.DarkGray
+                txtMarkOut.Text = DefaultMarkTime
+                txtMarkOut.ForeColor = System.Drawing.Color.DarkGray
+                rtbExtendedDescription.Text = DefaultDescriptionText
+                ' Finally reset colors and buttons etc.
+                Mode = EditMode.Scroll
+                SetColors()
+                EnableButtons()
+                rtbExtendedDescription.Focus()
+            End If
+            Cursor = Cursors.Default
+        End If
+    End Sub
+
+    Private Sub btnMarkIn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMarkIn.Click
+        If SelectedFile.Length > 0 Then
+            txtMarkIn.Text = TextBoxTime.Text
+            ' The Tag keeps the slider position next to the displayed time.
+            txtMarkIn.Tag = TrackBar.Value
+            ' Set to red in order to indicate "current time".
+            txtMarkIn.ForeColor = System.Drawing.Color.Red
+            ' Once a markin has been logged there may also be a markout
+
+            Mode = EditMode.Edit
+        End If
+    End Sub
+
+    Private Sub btnMarkOut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMarkOut.Click
+        If SelectedFile.Length > 0 Then
+            txtMarkOut.Text = TextBoxTime.Text
+            txtMarkOut.Tag = TrackBar.Value
+            ' Removing the colons turns a timecode into one number, so "00:01:02:03" becomes
+            ' 10203. This ordering only holds while every field has two digits, and any non-digit
+            ' text makes Convert throw.
+            Dim MarkIn As Integer = Convert.ToInt32(txtMarkIn.Text.Replace(":", ""))
+            Dim MarkOut As Integer = Convert.ToInt32(txtMarkOut.Text.Replace(":", ""))
+            If MarkOut < MarkIn Then
+                If MessageBox.Show("Mark Out time cannot be smaller than Mark In time" + Environment.NewLine + "Mark Out is now set to 00:00:00:00", "Markout < Markin", MessageBoxButtons.OK, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.OK Then
+                    txtMarkOut.Text = DefaultMarkTime
+                    txtMarkOut.ForeColor = System.Drawing.Color.DarkGray
+                End If
+            End If
+            txtMarkOut.ForeColor = System.Drawing.Color.Red
+            ' The caption is reset along with the pause so that the Play button toggles correctly
+            ' afterwards.
+            quickTimePlayer.Movie.Pause()
+            buttonPlay.Text = "Play"
+            Mode = EditMode.Scroll
+            EnableButtons()
+        End If
+    End Sub
+
+    Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSaveHoldNext.Click
+        If SelectedFile.Length > 0 Then
+            Cursor = Cursors.WaitCursor
+            If TextBoxClipName.Text = DefaultClipNameText Or TextBoxClipName.Text.Length = 0 Or txtMarkIn.Text = DefaultMarkTime Or txtMarkOut.Text = DefaultMarkTime Or cbxLocation.Text = DefaultLocation Or cbxScene.Text = DefaultScene Or cbxRecordType.Text = DefaultRecordType Or cbxEpisode.Text = DefaultEpisode Or cbxDay.Text = DefaultDay Then
+                MessageBox.Show("The clipname, or one or more masterdata fields are empty", " Field empty", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Else
+                ' The out mark becomes the next segment's in mark, so consecutive segments join
+                ' without a gap. It has to be copied before InsertTimeCode, which resets both
+                ' marks to DefaultMarkTime.
+                Dim TempMarkIn As String = txtMarkOut.Text
+                ' The Tag holds the slider position from btnMarkOut and is put back into
+                ' txtMarkIn.Tag as a string.
+                Dim TempMarkInTag As String = txtMarkOut.Tag
+                ' First write timecodes and data
+                InsertTimeCode()
+                defaultData.Update(cbxLocation.Text, cbxScene.Text, cbxRecordType.Text, cbxEpisode.Text, cbxDay.Text, TextBoxClipName.Text, cbx1.Checked, cbx2.Checked, cbx3.Checked, cbx4.Checked, _
+                                    cbx5.Checked, cbx6.Checked, cbx7.Checked, cbx8.Checked, cbx9.Checked, cbx10.Checked, cbx11.Checked, cbx12.Checked, cbx13.Checked, cbx14.Checked, _
+                                    cbx15.Checked, cbx16.Checked)
+                'Refresh the dataset
+                RefreshDataset(DiskName, System.IO.Path.GetFileName(SelectedFile))
+                ' Then load the defaults
+                rtbExtendedDescription.Text = DefaultDescriptionText
+
+                txtMarkIn.Text = TempMarkIn
+                txtMarkIn.Tag = TempMarkInTag
+                txtMarkIn.ForeColor = System.Drawing.Color.Red
+                txtMarkOut.ForeColor = System.Drawing.Color.DarkGray
+                ' Finally reset colors and buttons etc.
+                Mode = EditMode.Scroll
+                SetColors()
+                rtbExtendedDescription.Focus()
+            End If
+            Cursor = Cursors.Default
+        End If
+    End Sub
+
+    Private Sub ButtonSaveCandidates_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonSave.Click
+        SaveChangesToCandidates()
+    End Sub
+
+    Private Sub SaveChangesToCandidates()
+        Cursor = Cursors.WaitCursor
+        Dim TextboxCName As String
+        ' Index runs from 0 to 16, matching TextboxC0 to TextboxC16. The number in the control
+        ' name is used as candidateindex, and names are compared case-insensitively.
+        For Index As Integer = 0 To 16
+            TextboxCName = "TextboxC" & Index
+            For Each ctrl As Control In Me.TabPageCandidates.Controls
+                If TypeOf (ctrl) Is TextBox And ctrl.Name.ToLower = TextboxCName.ToLower() Then
+                    ' Each candidate is written on its own connection, so a failure on one name
+                    ' still lets the others be saved.
+                    Dim myCommand As New MySqlCommand
+                    Dim myConnection As New MySqlConnection
+                    myCommand.Connection = myConnection
+                    myConnection.ConnectionString = DatabaseConnectionString
+                    myCommand.CommandText = "update tblcandidates set candidatename = ?candidate where candidateindex = ?candidateindex"
+                    myCommand.Parameters.Add("?candidate", ctrl.Text)
+                    myCommand.Parameters.Add("?candidateindex", Index)
+                    ' Try to run the sql (to Update) the database
+                    Try
+                        myConnection.Open()
+                        myCommand.ExecuteNonQuery()
+                    Catch ex As MySqlException
+                        MsgBox("There was an error updating the database: " & ex.Message, MsgBoxStyle.OkOnly)
+                    Catch ex As SystemException
+                        MessageBox.Show(ex.Message)
+                    Catch ex As Exception
+                        MessageBox.Show(ex.Message)
+                    Finally
+                        myConnection.Close()
+                        Cursor = Cursors.Default
+                    End Try
+                End If
+            Next
+        Next
+        ' Reloading shows the names as they are now stored in the database.
+        LoadCandidates()
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        If MessageBox.Show("Changes will be lost. Cancel anyway?", "Cancel changes to candidates?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+            ' Reloading from the database discards any names edited but not saved.
+            LoadCandidates()
+        End If
+    End Sub
+
+    Private Sub RadioButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbLocation.Click
+    End Sub
+
+    ''' <summary>
+    ''' Every exception is swallowed here, including the one from SelectedItem being Nothing when
+    ''' nothing is selected.
+    ''' </summary>
+    Private Sub ListBoxSubDirs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBoxSubDirs.Click
+        Try
+            If (Me.ListBoxSubDirs.Items.Count > 0) Then
+                If (Me.ListBoxSubDirs.SelectedItem.ToString.Length <> 0) Then
+                    PopulateFiles(Me.ListBoxSubDirs.SelectedItem.ToString)
+                End If
+            End If
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+End Class

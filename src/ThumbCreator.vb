@@ -1,0 +1,3 @@
+Public Class ThumbCreator
+
+End Class
