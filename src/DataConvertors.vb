@@ -107,3 +107,44 @@ Public Class WSWMMConvertor
     End Function
 
 End Class
+'************************************************************
+'************************************************************
+
+''' <summary>
+''' Writes the table as an HTML table in an .xls file, which Excel opens as a sheet.
+''' </summary>
+Public Class ExcelConvertor
+    Public ShowExcelTableBorder As Boolean = False
+
+    Public Function Convert(ByVal oDataTable As DataTable, ByVal fullPath As String, ByVal fileName As String) As String
+
+        Dim strError As String = ""
+        Dim sb As New StringBuilder
+
+        sb.AppendLine("<html><head><meta http-equiv=""Content-Type"" content=""text/html; charset=utf-8""><title>" & System.Net.WebUtility.HtmlEncode(fileName) & "</title></head><body>")
+        sb.AppendLine(If(ShowExcelTableBorder, "<table border=""1"">", "<table>"))
+
+        'make up the header
+        Dim oColumn As DataColumn
+        sb.Append("<tr>")
+        For Each oColumn In oDataTable.Columns
+            sb.Append("<th>" & System.Net.WebUtility.HtmlEncode(oColumn.ColumnName) & "</th>")
+        Next
+        sb.AppendLine("</tr>")
+
+        'insert the data
+        Dim oRow As DataRow
+        For Each oRow In oDataTable.Rows
+            sb.Append("<tr>")
+            For Each oColumn In oDataTable.Columns
+                sb.Append("<td>" & System.Net.WebUtility.HtmlEncode(oRow(oColumn.ColumnName).ToString) & "</td>")
+            Next
+            sb.AppendLine("</tr>")
+        Next
+        sb.AppendLine("</table></body></html>")
+
+        File.WriteAllText(fullPath, sb.ToString, Encoding.UTF8)
+        Return strError
+
+    End Function
+End Class

@@ -83,144 +83,144 @@ Partial Public Class FormMainOlympicLog
             ' The disk name is only the first character of the drive text, lowercased, so "E:\" is
             ' stored as "e". An empty drive text makes Substring throw here, before the Try below,
             ' so nothing is written.
-            myCommand.Parameters.Add("?diskname", cbxDrives.Text.ToLower.Substring(0, 1))
-            myCommand.Parameters.Add("?disktype", DiskType.Trim)
-            myCommand.Parameters.Add("?fileName", txtSelectedClip.Text.Trim)
-            myCommand.Parameters.Add("?timeMarkIn", txtMarkIn.Text)
-            myCommand.Parameters.Add("?timeMarkOut", txtMarkOut.Text)
-            myCommand.Parameters.Add("?timestart", TimeStart)
-            myCommand.Parameters.Add("?end", TimeEnd)
-            myCommand.Parameters.Add("?location", cbxLocation.Text)
-            myCommand.Parameters.Add("?episode", cbxEpisode.Text.Trim)
-            myCommand.Parameters.Add("?shootingday", cbxDay.Text.Trim)
-            myCommand.Parameters.Add("?scenedescription", cbxScene.Text)
-            myCommand.Parameters.Add("?recordtype", cbxRecordType.Text)
+            myCommand.Parameters.AddWithValue("?diskname", cbxDrives.Text.ToLower.Substring(0, 1))
+            myCommand.Parameters.AddWithValue("?disktype", DiskType.Trim)
+            myCommand.Parameters.AddWithValue("?fileName", txtSelectedClip.Text.Trim)
+            myCommand.Parameters.AddWithValue("?timeMarkIn", txtMarkIn.Text)
+            myCommand.Parameters.AddWithValue("?timeMarkOut", txtMarkOut.Text)
+            myCommand.Parameters.AddWithValue("?timestart", TimeStart)
+            myCommand.Parameters.AddWithValue("?end", TimeEnd)
+            myCommand.Parameters.AddWithValue("?location", cbxLocation.Text)
+            myCommand.Parameters.AddWithValue("?episode", cbxEpisode.Text.Trim)
+            myCommand.Parameters.AddWithValue("?shootingday", cbxDay.Text.Trim)
+            myCommand.Parameters.AddWithValue("?scenedescription", cbxScene.Text)
+            myCommand.Parameters.AddWithValue("?recordtype", cbxRecordType.Text)
 
             ' Replace the single quote in the text by the double apostrophe to avoid the MySQL error on single ticks
             If rtbExtendedDescription.Text.Trim = DefaultDescriptionText Then
                 ' An untouched description is stored as a single space instead of the placeholder
                 ' text.
-                myCommand.Parameters.Add("?extendeddescription", " ")
+                myCommand.Parameters.AddWithValue("?extendeddescription", " ")
             Else
-                myCommand.Parameters.Add("?extendedDescription", rtbExtendedDescription.Text.Replace("'", "''"))
+                myCommand.Parameters.AddWithValue("?extendedDescription", rtbExtendedDescription.Text.Replace("'", "''"))
             End If
 
-            myCommand.Parameters.Add("?thumbnail", GetVideoThumbnail)
+            myCommand.Parameters.AddWithValue("?thumbnail", GetVideoThumbnail)
             ' The timecode column gets the slider's current position at save time, not the mark in
             ' position.
-            myCommand.Parameters.Add("?timecode", TrackBar.Value)
-            myCommand.Parameters.Add("?duration", Duration)
-            myCommand.Parameters.Add("?inouttime", InOutTime)
-            myCommand.Parameters.Add("?username", UserName)
+            myCommand.Parameters.AddWithValue("?timecode", TrackBar.Value)
+            myCommand.Parameters.AddWithValue("?duration", Duration)
+            myCommand.Parameters.AddWithValue("?inouttime", InOutTime)
+            myCommand.Parameters.AddWithValue("?username", UserName)
             If ClipName.Length > 0 Then
-                myCommand.Parameters.Add("?clipname", ClipName)
+                myCommand.Parameters.AddWithValue("?clipname", ClipName)
             Else
-                myCommand.Parameters.Add("?clipname", String.Empty)
+                myCommand.Parameters.AddWithValue("?clipname", String.Empty)
             End If
 
             If TextBoxDiskName.Text.Trim.Length = 0 Then
-                myCommand.Parameters.Add("?stickerdiskname", String.Empty)
+                myCommand.Parameters.AddWithValue("?stickerdiskname", String.Empty)
             Else
-                myCommand.Parameters.Add("?stickerdiskname", TextBoxDiskName.Text)
+                myCommand.Parameters.AddWithValue("?stickerdiskname", TextBoxDiskName.Text)
             End If
 
             ' Collect the candidates and write it to the database
             If cbx1.Checked Then
                 ' Each of cbx1 to cbx16 is stored in the kandidaat column with the same number, as
                 ' "Ja" when checked and "Nee" otherwise.
-                myCommand.Parameters.Add("?kandidaat1", "Ja")
+                myCommand.Parameters.AddWithValue("?kandidaat1", "Ja")
             Else
-                myCommand.Parameters.Add("?kandidaat1", "Nee")
+                myCommand.Parameters.AddWithValue("?kandidaat1", "Nee")
             End If
 
             If cbx2.Checked Then
-                myCommand.Parameters.Add("?kandidaat2", "Ja")
+                myCommand.Parameters.AddWithValue("?kandidaat2", "Ja")
             Else
-                myCommand.Parameters.Add("?kandidaat2", "Nee")
+                myCommand.Parameters.AddWithValue("?kandidaat2", "Nee")
             End If
 
             If cbx3.Checked Then
-                myCommand.Parameters.Add("?kandidaat3", "Ja")
+                myCommand.Parameters.AddWithValue("?kandidaat3", "Ja")
             Else
-                myCommand.Parameters.Add("?kandidaat3", "Nee")
+                myCommand.Parameters.AddWithValue("?kandidaat3", "Nee")
             End If
 
             If cbx4.Checked Then
-                myCommand.Parameters.Add("?kandidaat4", "Ja")
+                myCommand.Parameters.AddWithValue("?kandidaat4", "Ja")
             Else
-                myCommand.Parameters.Add("?kandidaat4", "Nee")
+                myCommand.Parameters.AddWithValue("?kandidaat4", "Nee")
             End If
 
             If cbx5.Checked Then
-                myCommand.Parameters.Add("?kandidaat5", "Ja")
+                myCommand.Parameters.AddWithValue("?kandidaat5", "Ja")
             Else
-                myCommand.Parameters.Add("?kandidaat5", "Nee")
+                myCommand.Parameters.AddWithValue("?kandidaat5", "Nee")
             End If
 
             If cbx6.Checked Then
-                myCommand.Parameters.Add("?kandidaat6", "Ja")
+                myCommand.Parameters.AddWithValue("?kandidaat6", "Ja")
             Else
-                myCommand.Parameters.Add("?kandidaat6", "Nee")
+                myCommand.Parameters.AddWithValue("?kandidaat6", "Nee")
             End If
 
             If cbx7.Checked Then
-                myCommand.Parameters.Add("?kandidaat7", "Ja")
+                myCommand.Parameters.AddWithValue("?kandidaat7", "Ja")
             Else
-                myCommand.Parameters.Add("?kandidaat7", "Nee")
+                myCommand.Parameters.AddWithValue("?kandidaat7", "Nee")
             End If
 
             If cbx8.Checked Then
-                myCommand.Parameters.Add("?kandidaat8", "Ja")
+                myCommand.Parameters.AddWithValue("?kandidaat8", "Ja")
             Else
-                myCommand.Parameters.Add("?kandidaat8", "Nee")
+                myCommand.Parameters.AddWithValue("?kandidaat8", "Nee")
             End If
 
             If cbx9.Checked Then
-                myCommand.Parameters.Add("?kandidaat9", "Ja")
+                myCommand.Parameters.AddWithValue("?kandidaat9", "Ja")
             Else
-                myCommand.Parameters.Add("?kandidaat9", "Nee")
+                myCommand.Parameters.AddWithValue("?kandidaat9", "Nee")
             End If
 
             If cbx10.Checked Then
-                myCommand.Parameters.Add("?kandidaat10", "Ja")
+                myCommand.Parameters.AddWithValue("?kandidaat10", "Ja")
             Else
-                myCommand.Parameters.Add("?kandidaat10", "Nee")
+                myCommand.Parameters.AddWithValue("?kandidaat10", "Nee")
             End If
 
             If cbx11.Checked Then
-                myCommand.Parameters.Add("?kandidaat11", "Ja")
+                myCommand.Parameters.AddWithValue("?kandidaat11", "Ja")
             Else
-                myCommand.Parameters.Add("?kandidaat11", "Nee")
+                myCommand.Parameters.AddWithValue("?kandidaat11", "Nee")
             End If
 
             If cbx12.Checked Then
-                myCommand.Parameters.Add("?kandidaat12", "Ja")
+                myCommand.Parameters.AddWithValue("?kandidaat12", "Ja")
             Else
-                myCommand.Parameters.Add("?kandidaat12", "Nee")
+                myCommand.Parameters.AddWithValue("?kandidaat12", "Nee")
             End If
 
             If cbx13.Checked Then
-                myCommand.Parameters.Add("?kandidaat13", "Ja")
+                myCommand.Parameters.AddWithValue("?kandidaat13", "Ja")
             Else
-                myCommand.Parameters.Add("?kandidaat13", "Nee")
+                myCommand.Parameters.AddWithValue("?kandidaat13", "Nee")
             End If
 
             If cbx14.Checked Then
-                myCommand.Parameters.Add("?kandidaat14", "Ja")
+                myCommand.Parameters.AddWithValue("?kandidaat14", "Ja")
             Else
-                myCommand.Parameters.Add("?kandidaat14", "Nee")
+                myCommand.Parameters.AddWithValue("?kandidaat14", "Nee")
             End If
 
             If cbx15.Checked Then
-                myCommand.Parameters.Add("?kandidaat15", "Ja")
+                myCommand.Parameters.AddWithValue("?kandidaat15", "Ja")
             Else
-                myCommand.Parameters.Add("?kandidaat15", "Nee")
+                myCommand.Parameters.AddWithValue("?kandidaat15", "Nee")
             End If
 
             If cbx16.Checked Then
-                myCommand.Parameters.Add("?kandidaat16", "Ja")
+                myCommand.Parameters.AddWithValue("?kandidaat16", "Ja")
             Else
-                myCommand.Parameters.Add("?kandidaat16", "Nee")
+                myCommand.Parameters.AddWithValue("?kandidaat16", "Nee")
             End If
 
             ' Try to run the sql (to Update) the database
@@ -339,8 +339,8 @@ Partial Public Class FormMainOlympicLog
         If DatasetIndex < (dataTableSpotInfo.Rows.Count - 1) Then
             ' Get the datasetindex out of the recordnumber
             Dim RecordArray() = TextBoxRecordNumber.Text.Split("/")
-            ' Set the dataSetIndex to the first part of it (the actual record number)
-            DatasetIndex = RecordArray(0) + 1
+            ' The first part is the record number, counted from 1, so it is the next record's index
+            DatasetIndex = RecordArray(0)
 
             ' Fill the fields with the next record
             Dim spotID As Integer = Convert.ToInt16(Me.ListViewSpots.Items(DatasetIndex).SubItems(5).Text)
@@ -359,8 +359,8 @@ Partial Public Class FormMainOlympicLog
             If DatasetIndex >= 0 Then
                 ' Get the datasetindex out of the recordnumber
                 Dim RecordArray() = TextBoxRecordNumber.Text.Split("/")
-                ' Set the dataSetIndex to the first part of it (the actual record number)
-                DatasetIndex = RecordArray(0) - 1
+                ' The first part is the record number, counted from 1; the previous record's index is two less
+                DatasetIndex = RecordArray(0) - 2
                 ' This keeps the index from going negative, so stepping back from the first record
                 ' reloads the first record.
                 If DatasetIndex < 0 Then
@@ -512,8 +512,8 @@ Partial Public Class FormMainOlympicLog
                     myCommand.Connection = myConnection
                     myConnection.ConnectionString = DatabaseConnectionString
                     myCommand.CommandText = "update tblcandidates set candidatename = ?candidate where candidateindex = ?candidateindex"
-                    myCommand.Parameters.Add("?candidate", ctrl.Text)
-                    myCommand.Parameters.Add("?candidateindex", Index)
+                    myCommand.Parameters.AddWithValue("?candidate", ctrl.Text)
+                    myCommand.Parameters.AddWithValue("?candidateindex", Index)
                     ' Try to run the sql (to Update) the database
                     Try
                         myConnection.Open()
@@ -549,7 +549,7 @@ Partial Public Class FormMainOlympicLog
     ''' Every exception is swallowed here, including the one from SelectedItem being Nothing when
     ''' nothing is selected.
     ''' </summary>
-    Private Sub ListBoxSubDirs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBoxSubDirs.Click
+    Private Sub ListBoxSubDirs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBoxSubDirs.Click, ListBoxSubDirs.DoubleClick
         Try
             If (Me.ListBoxSubDirs.Items.Count > 0) Then
                 If (Me.ListBoxSubDirs.SelectedItem.ToString.Length <> 0) Then
@@ -560,5 +560,211 @@ Partial Public Class FormMainOlympicLog
 
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Fills one of the lookup combo boxes from its table, with the default entry first, as
+    ''' LoadRecordType does.
+    ''' </summary>
+    Private Sub FillLookupList(ByVal comboBox As ComboBox, ByVal defaultText As String, ByVal query As String, ByVal column As String)
+        Cursor = Cursors.WaitCursor
+        comboBox.Items.Clear()
+        comboBox.Items.Add(defaultText)
+
+        Dim connection As New MySqlConnection
+        Try
+            connection.ConnectionString = DatabaseConnectionString
+            Dim adapter As New MySqlDataAdapter(query, connection)
+            Dim dataTable As New DataTable
+            adapter.Fill(dataTable)
+
+            For Index As Integer = 0 To (dataTable.Rows.Count - 1)
+                comboBox.Items.Add(dataTable.Rows(Index)(column))
+            Next
+
+        Catch ex As SystemException
+            MessageBox.Show(ex.Message)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        Finally
+            connection.Close()
+            Cursor = Cursors.Default
+        End Try
+    End Sub
+
+    Private Sub LoadScene()
+        FillLookupList(cbxScene, DefaultScene, "SELECT SceneDescription from tblScene order by SceneDescription asc", "SceneDescription")
+    End Sub
+
+    Private Sub LoadLocations()
+        FillLookupList(cbxLocation, DefaultLocation, "SELECT Location from tblLocation order by Location asc", "Location")
+    End Sub
+
+    Private Sub LoadEpisodes()
+        FillLookupList(cbxEpisode, DefaultEpisode, "SELECT Episode from tblEpisode order by Episode asc", "Episode")
+    End Sub
+
+    Private Sub LoadDays()
+        FillLookupList(cbxDay, DefaultDay, "SELECT DayNumber from tblDayNumber order by DayNumber asc", "DayNumber")
+    End Sub
+
+    ''' <summary>
+    ''' Shows each candidate name, by its candidateindex, in TextBoxC1 to TextBoxC16 and as the
+    ''' caption of cbx1 to cbx16.
+    ''' </summary>
+    Private Sub LoadCandidates()
+        Cursor = Cursors.WaitCursor
+        Dim connection As New MySqlConnection
+        Try
+            connection.ConnectionString = DatabaseConnectionString
+            Dim adapter As New MySqlDataAdapter("SELECT candidateindex, candidatename from tblcandidates order by candidateindex asc", connection)
+            Dim dataTable As New DataTable
+            adapter.Fill(dataTable)
+
+            For Each row As DataRow In dataTable.Rows
+                Dim Index As Integer = Convert.ToInt32(row("candidateindex"))
+                For Each ctrl As Control In TabPageCandidates.Controls.Find("TextBoxC" & Index, False).Concat(PanelCandidates.Controls.Find("cbx" & Index, False))
+                    ctrl.Text = row("candidatename").ToString
+                Next
+            Next
+
+        Catch ex As SystemException
+            MessageBox.Show(ex.Message)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        Finally
+            connection.Close()
+            Cursor = Cursors.Default
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Lists the folder's clip files: MXF for XDCAM, otherwise the types ticked on the Formats tab.
+    ''' </summary>
+    Private Sub PopulateFiles(ByVal folder As String)
+        Dim extensions As New List(Of String)
+        If rbXDCAM.Checked Then
+            extensions.Add(".MXF")
+        Else
+            For Each format As Object In clbFormats.CheckedItems
+                extensions.Add("." & format.ToString.ToUpper)
+            Next
+        End If
+
+        ListBoxFiles.Items.Clear()
+        For Each file As String In System.IO.Directory.GetFiles(folder)
+            If extensions.Contains(System.IO.Path.GetExtension(file).ToUpper) Then
+                ListBoxFiles.Items.Add(System.IO.Path.GetFileName(file))
+            End If
+        Next
+        LabelFilesInDirectory.Text = ListBoxFiles.Items.Count & " files"
+    End Sub
+
+    ''' <summary>
+    ''' Reads the file's segments into dataTableSpotInfo and ListViewSpots (the id in SubItems(5)).
+    ''' With drawMarkers, each segment's mark in and mark out is also shown on the trackbar.
+    ''' </summary>
+    Private Sub LoadSpotInfoDataset(ByVal fileName As String, ByVal drawMarkers As Boolean)
+        Cursor = Cursors.WaitCursor
+        Dim connection As New MySqlConnection
+        Try
+            connection.ConnectionString = DatabaseConnectionString
+            dataAdapterSpotInfo = New MySqlDataAdapter("SELECT * from tblspotinfo where filename = @fileName order by timemarkin asc, id asc", connection)
+            dataAdapterSpotInfo.SelectCommand.Parameters.AddWithValue("@fileName", fileName)
+            dataTableSpotInfo = New DataTable
+            dataAdapterSpotInfo.Fill(dataTableSpotInfo)
+
+            ListViewSpots.Items.Clear()
+            For Each row As DataRow In dataTableSpotInfo.Rows
+                Dim item As New ListViewItem(row("timemarkin").ToString)
+                item.SubItems.Add(row("timemarkout").ToString)
+                item.SubItems.Add(row("extendeddescription").ToString)
+                item.SubItems.Add(row("filename").ToString)
+                item.SubItems.Add(row("clipname").ToString)
+                item.SubItems.Add(row("id").ToString)
+                ListViewSpots.Items.Add(item)
+            Next
+            ' No segment is loaded yet: the next record is the first.
+            DatasetIndex = -1
+            TextBoxRecordNumber.Text = "0/" & dataTableSpotInfo.Rows.Count
+
+            If drawMarkers Then
+                For Each marker As SpotterMarker In markerList
+                    marker.Dispose()
+                Next
+                markerList.Clear()
+                For Index As Integer = 0 To dataTableSpotInfo.Rows.Count - 1
+                    Dim markIn As String = dataTableSpotInfo.Rows(Index)("timemarkin").ToString
+                    Dim markOut As String = dataTableSpotInfo.Rows(Index)("timemarkout").ToString
+                    markerList.Add(New SpotterMarker(MarkerLeft(markIn), TrackBar.Bottom - 6, GroupBoxdocktrackbar, MarkerColor.MarkIn, markIn, Index + 1))
+                    markerList.Add(New SpotterMarker(MarkerLeft(markOut), TrackBar.Bottom - 6, GroupBoxdocktrackbar, MarkerColor.MarkOut, markOut, Index + 1))
+                Next
+            End If
+
+        Catch ex As SystemException
+            MessageBox.Show(ex.Message)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        Finally
+            connection.Close()
+            Cursor = Cursors.Default
+        End Try
+    End Sub
+
+    Private Sub RefreshDataset(ByVal diskName As String, ByVal fileName As String)
+        LoadSpotInfoDataset(fileName, True)
+    End Sub
+
+    ''' <summary>
+    ''' Loads one segment into the fields and shows its place as "recordNumber/count".
+    ''' </summary>
+    Private Sub FillSpotDatarows(ByVal spotID As Integer, ByVal recordNumber As Integer)
+        Dim rows() As DataRow = dataTableSpotInfo.Select("id = " & spotID)
+        If rows.Length > 0 Then
+            Dim row As DataRow = rows(0)
+            txtMarkIn.Text = row("timemarkin").ToString
+            txtMarkIn.Tag = MovieTimeOf(txtMarkIn.Text)
+            txtMarkIn.ForeColor = System.Drawing.Color.Red
+            txtMarkOut.Text = row("timemarkout").ToString
+            txtMarkOut.Tag = MovieTimeOf(txtMarkOut.Text)
+            txtMarkOut.ForeColor = System.Drawing.Color.Red
+            cbxLocation.Text = row("location").ToString
+            cbxScene.Text = row("scenedescription").ToString
+            cbxRecordType.Text = row("recordtype").ToString
+            cbxEpisode.Text = row("episode").ToString
+            cbxDay.Text = row("shootingday").ToString
+            TextBoxClipName.Text = row("clipname").ToString
+            If row("extendeddescription").ToString.Trim.Length = 0 Then
+                rtbExtendedDescription.Text = DefaultDescriptionText
+            Else
+                rtbExtendedDescription.Text = row("extendeddescription").ToString
+            End If
+            For Index As Integer = 1 To 16
+                CType(PanelCandidates.Controls("cbx" & Index), CheckBox).Checked = (row("kandidaat" & Index).ToString = "Ja")
+            Next
+            lblID.Text = spotID.ToString
+            DatasetIndex = recordNumber - 1
+            TextBoxRecordNumber.Text = recordNumber & "/" & dataTableSpotInfo.Rows.Count
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The time code that the player stands at: the clip's start plus the movie's time.
+    ''' </summary>
+    Private Function currentTimeCode() As String
+        Dim frames As Integer = CInt(quickTimePlayer.Movie.Time * FramesPerSecond \ quickTimePlayer.Movie.TimeScale)
+        Return timeCodeInstance.sumTimeCodes(TimeStart, timeCodeInstance.framesToTimeCode(frames, FramesPerSecond), FramesPerSecond, timeCodeFormat.asTimeCode)
+    End Function
+
+    ''' <summary>
+    ''' The movie time (the trackbar's unit) of a time code of this clip.
+    ''' </summary>
+    Private Function MovieTimeOf(ByVal timeCode As String) As Integer
+        Dim frames As Integer = timeCodeInstance.timeCodeToFrames(timeCode, FramesPerSecond) - timeCodeInstance.timeCodeToFrames(TimeStart, FramesPerSecond)
+        Return frames * quickTimePlayer.Movie.TimeScale \ FramesPerSecond
+    End Function
+
+    Private Function MarkerLeft(ByVal timeCode As String) As Integer
+        Return TrackBar.Left + 12 + CInt(CLng(MovieTimeOf(timeCode)) * (TrackBar.Width - 24) \ Math.Max(1, TrackBar.Maximum))
+    End Function
 
 End Class

@@ -71,109 +71,109 @@ Partial Public Class FormMainOlympicLog
          ' to the single record confirmed in ButtonUpdate_Click.
          sqlCmd.CommandText = "UPDATE tblspotinfo set timemarkin = ?timeMarkIn, clipname = ?clipname, timemarkout = ?timeMarkOut, location = ?location, episode = ?episode, shootingday = ?shootingday, scenedescription = ?scenedescription, recordtype = ?recordtype, kandidaat1 = ?kandidaat1, kandidaat2 = ?kandidaat2, kandidaat3 = ?kandidaat3, kandidaat4 = ?kandidaat4, kandidaat5 = ?kandidaat5, kandidaat6 = ?kandidaat6, kandidaat7 = ?kandidaat7, kandidaat8 = ?kandidaat8, kandidaat9 = ?kandidaat9, kandidaat10 = ?kandidaat10, kandidaat11 = ?kandidaat11, kandidaat12 = ?kandidaat12, kandidaat13 = ?kandidaat13, kandidaat14 = ?kandidaat14, kandidaat15 = ?kandidaat15, kandidaat16 = ?kandidaat16, extendeddescription = ?extendeddescription, duration = ?duration, inouttime = ?inouttime where id = ?id"
 
-         sqlCmd.Parameters.Add("?timeMarkIn", txtMarkIn.Text)
-         sqlCmd.Parameters.Add("?timeMarkOut", txtMarkOut.Text)
-         sqlCmd.Parameters.Add("?location", cbxLocation.Text)
-         sqlCmd.Parameters.Add("?episode", cbxEpisode.Text.Trim())
-         sqlCmd.Parameters.Add("?clipname", TextBoxClipName.Text.Trim)
-         sqlCmd.Parameters.Add("?shootingday", cbxDay.Text.Trim())
-         sqlCmd.Parameters.Add("?scenedescription", cbxScene.Text)
-         sqlCmd.Parameters.Add("?recordtype", cbxRecordType.Text)
+         sqlCmd.Parameters.AddWithValue("?timeMarkIn", txtMarkIn.Text)
+         sqlCmd.Parameters.AddWithValue("?timeMarkOut", txtMarkOut.Text)
+         sqlCmd.Parameters.AddWithValue("?location", cbxLocation.Text)
+         sqlCmd.Parameters.AddWithValue("?episode", cbxEpisode.Text.Trim())
+         sqlCmd.Parameters.AddWithValue("?clipname", TextBoxClipName.Text.Trim)
+         sqlCmd.Parameters.AddWithValue("?shootingday", cbxDay.Text.Trim())
+         sqlCmd.Parameters.AddWithValue("?scenedescription", cbxScene.Text)
+         sqlCmd.Parameters.AddWithValue("?recordtype", cbxRecordType.Text)
 
-         sqlCmd.Parameters.Add("?duration", Duration)
-         sqlCmd.Parameters.Add("?inouttime", inOutTime)
-         sqlCmd.Parameters.Add("?id", id)
+         sqlCmd.Parameters.AddWithValue("?duration", Duration)
+         sqlCmd.Parameters.AddWithValue("?inouttime", inOutTime)
+         sqlCmd.Parameters.AddWithValue("?id", id)
 
          ' When the description box still holds its default prompt text, a single space is stored
          ' so the prompt never reaches the database.
          If rtbExtendedDescription.Text.Trim = DefaultDescriptionText Then
-            sqlCmd.Parameters.Add("?extendeddescription", " ")
+            sqlCmd.Parameters.AddWithValue("?extendeddescription", " ")
          Else
-            sqlCmd.Parameters.Add("?extendedDescription", rtbExtendedDescription.Text.Replace("'", "''"))
+            sqlCmd.Parameters.AddWithValue("?extendedDescription", rtbExtendedDescription.Text.Replace("'", "''"))
          End If
 
          ' Candidates are stored as the strings "Ja" or "Nee", never as booleans. Anything reading
          ' these columns must compare against those exact words. kandidaatN always comes from
          ' cbxN.
          If cbx1.Checked Then
-            sqlCmd.Parameters.Add("?kandidaat1", "Ja")
+            sqlCmd.Parameters.AddWithValue("?kandidaat1", "Ja")
          Else
-            sqlCmd.Parameters.Add("?kandidaat1", "Nee")
+            sqlCmd.Parameters.AddWithValue("?kandidaat1", "Nee")
          End If
          If cbx2.Checked Then
-            sqlCmd.Parameters.Add("?kandidaat2", "Ja")
+            sqlCmd.Parameters.AddWithValue("?kandidaat2", "Ja")
          Else
-            sqlCmd.Parameters.Add("?kandidaat2", "Nee")
+            sqlCmd.Parameters.AddWithValue("?kandidaat2", "Nee")
          End If
          If cbx3.Checked Then
-            sqlCmd.Parameters.Add("?kandidaat3", "Ja")
+            sqlCmd.Parameters.AddWithValue("?kandidaat3", "Ja")
          Else
-            sqlCmd.Parameters.Add("?kandidaat3", "Nee")
+            sqlCmd.Parameters.AddWithValue("?kandidaat3", "Nee")
          End If
          If cbx4.Checked Then
-            sqlCmd.Parameters.Add("?kandidaat4", "Ja")
+            sqlCmd.Parameters.AddWithValue("?kandidaat4", "Ja")
          Else
-            sqlCmd.Parameters.Add("?kandidaat4", "Nee")
+            sqlCmd.Parameters.AddWithValue("?kandidaat4", "Nee")
          End If
          If cbx5.Checked Then
-            sqlCmd.Parameters.Add("?kandidaat5", "Ja")
+            sqlCmd.Parameters.AddWithValue("?kandidaat5", "Ja")
          Else
-            sqlCmd.Parameters.Add("?kandidaat5", "Nee")
+            sqlCmd.Parameters.AddWithValue("?kandidaat5", "Nee")
          End If
          If cbx6.Checked Then
-            sqlCmd.Parameters.Add("?kandidaat6", "Ja")
+            sqlCmd.Parameters.AddWithValue("?kandidaat6", "Ja")
          Else
-            sqlCmd.Parameters.Add("?kandidaat6", "Nee")
+            sqlCmd.Parameters.AddWithValue("?kandidaat6", "Nee")
          End If
          If cbx7.Checked Then
-            sqlCmd.Parameters.Add("?kandidaat7", "Ja")
+            sqlCmd.Parameters.AddWithValue("?kandidaat7", "Ja")
          Else
-            sqlCmd.Parameters.Add("?kandidaat7", "Nee")
+            sqlCmd.Parameters.AddWithValue("?kandidaat7", "Nee")
          End If
          If cbx8.Checked Then
-            sqlCmd.Parameters.Add("?kandidaat8", "Ja")
+            sqlCmd.Parameters.AddWithValue("?kandidaat8", "Ja")
          Else
-            sqlCmd.Parameters.Add("?kandidaat8", "Nee")
+            sqlCmd.Parameters.AddWithValue("?kandidaat8", "Nee")
          End If
          If cbx9.Checked Then
-            sqlCmd.Parameters.Add("?kandidaat9", "Ja")
+            sqlCmd.Parameters.AddWithValue("?kandidaat9", "Ja")
          Else
-            sqlCmd.Parameters.Add("?kandidaat9", "Nee")
+            sqlCmd.Parameters.AddWithValue("?kandidaat9", "Nee")
          End If
          If cbx10.Checked Then
-            sqlCmd.Parameters.Add("?kandidaat10", "Ja")
+            sqlCmd.Parameters.AddWithValue("?kandidaat10", "Ja")
          Else
-            sqlCmd.Parameters.Add("?kandidaat10", "Nee")
+            sqlCmd.Parameters.AddWithValue("?kandidaat10", "Nee")
          End If
          If cbx11.Checked Then
-            sqlCmd.Parameters.Add("?kandidaat11", "Ja")
+            sqlCmd.Parameters.AddWithValue("?kandidaat11", "Ja")
          Else
-            sqlCmd.Parameters.Add("?kandidaat11", "Nee")
+            sqlCmd.Parameters.AddWithValue("?kandidaat11", "Nee")
          End If
          If cbx12.Checked Then
-            sqlCmd.Parameters.Add("?kandidaat12", "Ja")
+            sqlCmd.Parameters.AddWithValue("?kandidaat12", "Ja")
          Else
-            sqlCmd.Parameters.Add("?kandidaat12", "Nee")
+            sqlCmd.Parameters.AddWithValue("?kandidaat12", "Nee")
          End If
          If cbx13.Checked Then
-            sqlCmd.Parameters.Add("?kandidaat13", "Ja")
+            sqlCmd.Parameters.AddWithValue("?kandidaat13", "Ja")
          Else
-            sqlCmd.Parameters.Add("?kandidaat13", "Nee")
+            sqlCmd.Parameters.AddWithValue("?kandidaat13", "Nee")
          End If
          If cbx14.Checked Then
-            sqlCmd.Parameters.Add("?kandidaat14", "Ja")
+            sqlCmd.Parameters.AddWithValue("?kandidaat14", "Ja")
          Else
-            sqlCmd.Parameters.Add("?kandidaat14", "Nee")
+            sqlCmd.Parameters.AddWithValue("?kandidaat14", "Nee")
          End If
          If cbx15.Checked Then
-            sqlCmd.Parameters.Add("?kandidaat15", "Ja")
+            sqlCmd.Parameters.AddWithValue("?kandidaat15", "Ja")
          Else
-            sqlCmd.Parameters.Add("?kandidaat15", "Nee")
+            sqlCmd.Parameters.AddWithValue("?kandidaat15", "Nee")
          End If
          If cbx16.Checked Then
-            sqlCmd.Parameters.Add("?kandidaat16", "Ja")
+            sqlCmd.Parameters.AddWithValue("?kandidaat16", "Ja")
          Else
-            sqlCmd.Parameters.Add("?kandidaat16", "Nee")
+            sqlCmd.Parameters.AddWithValue("?kandidaat16", "Nee")
          End If
 
 
@@ -217,7 +217,7 @@ Partial Public Class FormMainOlympicLog
          sqlCmd.Connection = sqlConnection
          sqlConnection.ConnectionString = DatabaseConnectionString
          sqlCmd.CommandText = commandText
-         sqlCmd.Parameters.Add("?id", timecodeID)
+         sqlCmd.Parameters.AddWithValue("?id", timecodeID)
 
          Try
             sqlConnection.Open()
