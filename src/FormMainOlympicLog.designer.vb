@@ -826,7 +826,6 @@ Partial Class FormMainOlympicLog
         '
         'cbxLocation
         '
-        Me.cbxLocation.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cbxLocation.FormattingEnabled = True
         Me.cbxLocation.Location = New System.Drawing.Point(10, 48)
         Me.cbxLocation.Name = "cbxLocation"
@@ -835,7 +834,6 @@ Partial Class FormMainOlympicLog
         '
         'cbxScene
         '
-        Me.cbxScene.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cbxScene.FormattingEnabled = True
         Me.cbxScene.Location = New System.Drawing.Point(245, 48)
         Me.cbxScene.Name = "cbxScene"
@@ -844,7 +842,6 @@ Partial Class FormMainOlympicLog
         '
         'cbxRecordType
         '
-        Me.cbxRecordType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cbxRecordType.FormattingEnabled = True
         Me.cbxRecordType.Location = New System.Drawing.Point(10, 76)
         Me.cbxRecordType.Name = "cbxRecordType"
@@ -853,7 +850,6 @@ Partial Class FormMainOlympicLog
         '
         'cbxEpisode
         '
-        Me.cbxEpisode.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cbxEpisode.FormattingEnabled = True
         Me.cbxEpisode.Location = New System.Drawing.Point(245, 76)
         Me.cbxEpisode.Name = "cbxEpisode"
@@ -862,7 +858,6 @@ Partial Class FormMainOlympicLog
         '
         'cbxDay
         '
-        Me.cbxDay.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cbxDay.FormattingEnabled = True
         Me.cbxDay.Location = New System.Drawing.Point(10, 104)
         Me.cbxDay.Name = "cbxDay"
