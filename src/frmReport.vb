@@ -182,7 +182,7 @@ Public Class FrmReport
                 Catch ex As Exception
                 End Try
             End If
-        ElseIf cbxExportType.Text.ToLower.IndexOf("WSWMM") > -1 Then
+        ElseIf cbxExportType.Text.ToLower.IndexOf("wswmm") > -1 Then
             SaveFileDialog.DefaultExt = "wswmm"
             SaveFileDialog.Filter = "Windows Movie Maker|*.wswmm"
             If SaveFileDialog.ShowDialog = DialogResult.OK Then

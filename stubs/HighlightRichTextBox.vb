@@ -1,5 +1,6 @@
 ' Stand-in for Tarro.Windows.Forms.RichTextBox: a RichTextBox that gives every occurrence of a
-' text a back colour, and clears those highlights again.
+' text a colour, and clears those highlights again. Mono's RichTextBox keeps one back colour for
+' the whole box, so a highlight colours the matched text itself.
 Namespace Tarro.Windows.Forms
     Public Class RichTextBox
         Inherits System.Windows.Forms.RichTextBox
@@ -14,19 +15,19 @@ Namespace Tarro.Windows.Forms
             While found > -1
                 If Not wholeWord OrElse IsWordBound(found - 1) AndAlso IsWordBound(found + text.Length) Then
                     [Select](found, text.Length)
-                    SelectionBackColor = color
+                    SelectionColor = color
                 End If
                 found = Me.Text.IndexOf(text, found + text.Length, comparison)
             End While
             [Select](keepStart, keepLength)
         End Sub
 
-        ''' <summary>Gives the whole text the box's own back colour; restoreSelection keeps the caret where it was.</summary>
+        ''' <summary>Gives the whole text the box's own colour again; restoreSelection keeps the caret where it was.</summary>
         Public Sub ClearBackColor(ByVal restoreSelection As Boolean)
             Dim keepStart As Integer = SelectionStart
             Dim keepLength As Integer = SelectionLength
             SelectAll()
-            SelectionBackColor = BackColor
+            SelectionColor = ForeColor
             If restoreSelection Then [Select](keepStart, keepLength) Else [Select](0, 0)
         End Sub
 

@@ -20,12 +20,15 @@ Public Module Ui
         If uiThread Is Nothing Then
             Dim ready As New ManualResetEvent(False)
             uiThread = New Thread(Sub()
-                                      host = New Form With {.ShowInTaskbar = False}
-                                      Dim handle As IntPtr = host.Handle
-                                      Dim poll As New System.Windows.Forms.Timer With {.Interval = 100}
-                                      AddHandler poll.Tick, AddressOf AnswerDialogs
-                                      poll.Start()
-                                      ready.Set()
+                                      Try
+                                          host = New Form With {.ShowInTaskbar = False}
+                                          Dim handle As IntPtr = host.Handle
+                                          Dim poll As New System.Windows.Forms.Timer With {.Interval = 100}
+                                          AddHandler poll.Tick, AddressOf AnswerDialogs
+                                          poll.Start()
+                                      Finally
+                                          ready.Set()
+                                      End Try
                                       Application.Run()
                                   End Sub)
             uiThread.SetApartmentState(ApartmentState.STA)
@@ -33,6 +36,7 @@ Public Module Ui
             uiThread.Start()
             ready.WaitOne()
         End If
+        If host Is Nothing Then Throw New InvalidOperationException("no display for the UI thread")
         Dim failure As Exception = Nothing
         host.Invoke(Sub()
                         Try
@@ -57,6 +61,8 @@ Public Module Ui
         For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
             If open.Modal AndAlso open.Visible AndAlso Not answered.Contains(open) Then
                 answered.Add(open)
+                ' A file dialog's form is shown again for the next dialog: it counts as new once hidden.
+                AddHandler open.VisibleChanged, Sub() If Not open.Visible Then answered.Remove(open)
                 If answers.Count = 0 Then
                     Dialogs.Add("unexpected: " & open.Text)
                     open.Close()
@@ -84,7 +90,7 @@ Public Module Ui
     ''' <summary>Types a path into a file dialog and presses its Open or Save button.</summary>
     Public Function ChooseFile(ByVal path As String) As Action(Of Form)
         Return Sub(dialog)
-                   All(Of ComboBox)(dialog).First().Text = path
+                   All(Of ComboBox)(dialog).First(Function(box) box.DropDownStyle = ComboBoxStyle.DropDown).Text = path
                    All(Of Button)(dialog).First(Function(b) b.Text.Replace("&", "") = "Open" OrElse b.Text.Replace("&", "") = "Save").PerformClick()
                End Sub
     End Function
