@@ -189,6 +189,15 @@ Public Class MainFormTests
                    Ui.Raise(Ui.Find(Of TrackBar)(form, "TrackBar"), "OnMouseLeave")
                    Assert.True(Ui.WaitFor(Function() Text("TextBoxTime") >= "10:00:05:00"), Text("TextBoxTime"))
                    Ui.Click(form, "btnStop")
+                   Ui.Click(form, "btnForwardTimes3")
+                   Ui.Raise(Ui.Find(Of TrackBar)(form, "TrackBar"), "OnMouseLeave")
+                   Assert.True(Ui.WaitFor(Function() Text("TextBoxTime") >= "10:00:07:00"), Text("TextBoxTime"))
+                   Ui.Click(form, "btnStop")
+                   Ui.Click(form, "btnGotoMarkIn")
+                   Ui.Click(form, "buttonFastReverse")
+                   Ui.Raise(Ui.Find(Of TrackBar)(form, "TrackBar"), "OnMouseLeave")
+                   Assert.True(Ui.WaitFor(Function() Text("TextBoxTime") = "10:00:03:14"), Text("TextBoxTime"))
+                   Ui.Click(form, "btnStop")
                End Sub)
     End Sub
 
