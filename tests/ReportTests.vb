@@ -175,7 +175,7 @@ Public Class ReportTests
         Ui.Run(Sub()
                    Refresh()
                    Ui.Click(report, "btnPrint")
-                   Assert.Equal("%PDF", File.ReadAllText("Spotlog.pdf").Substring(0, 4))
+                   Assert.Equal(3, PdfSharp.Pdf.IO.PdfReader.Open("Spotlog.pdf", PdfSharp.Pdf.IO.PdfDocumentOpenMode.Import).PageCount)
                    Assert.Equal("00:00:02:00", report.dataTableReport.Rows(0)("duration"))
                    Assert.Equal("00:00:03:24", report.dataTableReport.Rows(1)("duration"))
                    Ui.Click(report, "btnExportToText")
