@@ -110,23 +110,19 @@ Namespace Syncfusion.Pdf.Graphics
     Public Enum PdfTextAlignment
         Left
         Center
-        Right
     End Enum
 
     Public Enum PdfVerticalAlignment
-        Top
         Middle
         Bottom
     End Enum
 
     Public Enum PdfLayoutBreakType
-        FitPage
         FitElement
     End Enum
 
     Public Enum PdfLayoutType
         Paginate
-        OnePage
     End Enum
 
     Public Class PdfStandardFont
@@ -197,7 +193,7 @@ Namespace Syncfusion.Pdf.Graphics
         Friend Function ToXStringFormat() As XStringFormat
             Dim format As New XStringFormat()
             format.Alignment = CType(Alignment, XStringAlignment)
-            format.LineAlignment = If(LineAlignment = PdfVerticalAlignment.Top, XLineAlignment.Near, If(LineAlignment = PdfVerticalAlignment.Middle, XLineAlignment.Center, XLineAlignment.Far))
+            format.LineAlignment = If(LineAlignment = PdfVerticalAlignment.Middle, XLineAlignment.Center, XLineAlignment.Far)
             Return format
         End Function
     End Class
@@ -266,17 +262,14 @@ End Namespace
 Namespace Syncfusion.Pdf.Tables
     Public Enum PdfLightTableDataSourceType
         External
-        TableDirect
     End Enum
 
     Public Enum PdfBorderOverlapStyle
         Overlap
-        Inside
     End Enum
 
     Public Enum PdfHeaderSource
         ColumnCaptions
-        Rows
     End Enum
 
     Public Class PdfCellStyle
