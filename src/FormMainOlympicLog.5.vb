@@ -304,8 +304,10 @@ Public Partial Class FormMainOlympicLog
         End If
     End Sub
 
+    ''' <summary>
+    ''' The first click already selected the segment and filled its fields: go to its mark in.
+    ''' </summary>
     Private Sub ListViewSpots_DoubleClick(sender As Object, e As EventArgs) Handles ListViewSpots.DoubleClick
-        ListViewSpots_SelectedIndexChanged(sender, e)
         btnGotoMarkIn_Click(sender, e)
     End Sub
 
