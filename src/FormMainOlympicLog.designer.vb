@@ -1010,8 +1010,8 @@ Partial Class FormMainOlympicLog
         '
         'TabPageBasicData
         '
-        Me.TabPageBasicData.Controls.Add(Me.Panel6)
         Me.TabPageBasicData.Controls.Add(Me.Panel7)
+        Me.TabPageBasicData.Controls.Add(Me.Panel6)
         Me.TabPageBasicData.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPageBasicData.UseVisualStyleBackColor = True
         Me.TabPageBasicData.Location = New System.Drawing.Point(4, 22)
