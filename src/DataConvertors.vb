@@ -58,7 +58,7 @@ Public Class CSVConvertor
         Dim oRow As DataRow
         For Each oRow In oDataTable.Rows
             For Each oColumn In oDataTable.Columns
-                sb.Append(oRow(oColumn.ColumnName) & ",")
+                sb.Append(oRow(oColumn.ColumnName).ToString & ",")
             Next
             sw.WriteLine(sb.ToString.Substring(0, (sb.ToString.Length - 1)))
             sb.Length = 0 'Clear sb
@@ -95,7 +95,7 @@ Public Class WSWMMConvertor
         Dim oRow As DataRow
         For Each oRow In oDataTable.Rows
             For Each oColumn In oDataTable.Columns
-                sb.Append(oRow(oColumn.ColumnName) & ",")
+                sb.Append(oRow(oColumn.ColumnName).ToString & ",")
             Next
             sw.WriteLine(sb.ToString.Substring(0, (sb.ToString.Length - 1)))
             sb.Length = 0 'Clear sb
