@@ -46,7 +46,10 @@ Public Partial Class FormMainOlympicLog
     End Sub
 
     Private Sub LinkLabelFormats_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabelFormats.LinkClicked
-        System.Diagnostics.Process.Start("Mailto:support@cliplogger.example")
+        Try
+            System.Diagnostics.Process.Start("Mailto:support@cliplogger.example")
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub btnRegister_Click(sender As Object, e As EventArgs) Handles btnRegister.Click

@@ -9,7 +9,10 @@ Public Class FrmLicense
     End Sub
 
     Private Sub btnSendMail_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSendMail.Click
-        Process.Start("https://secure.avangate.com/order/checkout.php?PRODS=YOUR_PRODUCT_ID&QTY=1&CART=1")
+        Try
+            Process.Start("https://secure.avangate.com/order/checkout.php?PRODS=YOUR_PRODUCT_ID&QTY=1&CART=1")
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub btnCheck_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCheck.Click
