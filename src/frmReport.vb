@@ -155,7 +155,10 @@ Public Class FrmReport
                 ' so.
                 _convertor.Convert(Me.dataTableReport, System.IO.Path.GetFullPath(SaveFileDialog.FileName), System.IO.Path.GetFileName(SaveFileDialog.FileName))
                 ' Opens the written file with the application associated with its extension.
-                Process.Start(SaveFileDialog.FileName)
+                Try
+                    Process.Start(SaveFileDialog.FileName)
+                Catch ex As Exception
+                End Try
             End If
         ElseIf cbxExportType.Text.ToLower.IndexOf("avid") > -1 Then
             SaveFileDialog.DefaultExt = "ale"
@@ -468,7 +471,9 @@ Public Class FrmReport
 
         ' Rows and columns are both cleared so Fill rebuilds the schema from the select list.
         ' Clearing the columns also lets IsSelected be added again below; adding it to a table
-        ' that still had it would throw.
+        ' that still had it would throw. The grid lets go of the table first: a grid that stays
+        ' bound while its columns are cleared shows nothing until the next refresh.
+        DataGrid.DataSource = Nothing
         Me.dataTableReport.Clear()
         Me.dataTableReport.Columns.Clear()
 
@@ -596,9 +601,7 @@ Public Class FrmReport
             dataTableReport.Columns("isselected").ColumnMapping = MappingType.Hidden
             dataTableReport.Columns("diskname").ColumnMapping = MappingType.Hidden
             dataTableReport.Columns("extendeddescription").ColumnMapping = MappingType.Hidden
-            ' The grid is bound once and then stays bound to this same DataTable instance, because
-            ' refreshes clear the table instead of replacing it. An empty result therefore still
-            ' empties an already bound grid.
+            ' The grid is bound again after each fill; an empty result leaves it unbound and empty.
             If dataTableReport.Rows.Count > 0 Then
                 DataGrid.DataSource = Me.dataTableReport
             End If

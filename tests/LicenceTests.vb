@@ -78,6 +78,10 @@ Public Class LicenceTests
                    Ui.Expect(Ui.Press("OK"))
                    Ui.Click(window, "ButtonSendCode")
                    Assert.Equal({"Registration failed!"}, Ui.Dialogs)
+
+                   ' No browser can be opened here: the online registration leaves the window open.
+                   Ui.Click(window, "btnSendMail")
+                   Assert.True(window.Visible)
                End Sub)
     End Sub
 

@@ -135,6 +135,10 @@ Public Class MainFormTests
                    folders.SelectedIndex = 0
                    Ui.Raise(folders, "OnClick")
                    Assert.Equal({"C0003.MP4"}, Ui.Find(Of ListBox)(form, "ListBoxFiles").Items.Cast(Of String))
+                   ' No mail program can be opened here: the link leaves the program running.
+                   Dim link As LinkLabel = Ui.Find(Of LinkLabel)(form, "LinkLabelFormats")
+                   Ui.Raise(link, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(link.Links(0)))
+                   Assert.True(form.Visible)
                End Sub)
     End Sub
 
@@ -391,7 +395,11 @@ Public Class MainFormTests
     <Fact>
     Public Sub BasicDataRecordsAreAddedAndDeletedAndTheEditorFollows()
         Ui.Run(Sub()
-                   Ui.Find(Of TabControl)(form, "TabControl").SelectedTab = Ui.Find(Of TabPage)(form, "TabPageBasicData")
+                   Dim page As TabPage = Ui.Find(Of TabPage)(form, "TabPageBasicData")
+                   Ui.Find(Of TabControl)(form, "TabControl").SelectedTab = page
+                   ' The New button's centre is on the Records side, not under the Table group's panel.
+                   Dim button As Button = Ui.Find(Of Button)(form, "btnNew")
+                   Assert.Same(Ui.Find(Of Panel)(form, "Panel7"), page.GetChildAtPoint(page.PointToClient(button.PointToScreen(New Point(button.Width \ 2, button.Height \ 2)))))
                    Ui.Find(Of RadioButton)(form, "rbLocation").Checked = True
                    Dim list As ListBox = Ui.Find(Of ListBox)(form, "ListBoxStemTables")
                    Assert.Equal({"Beach", "Studio"}, list.Items.Cast(Of String))

@@ -29,13 +29,19 @@ Public Class ReportTests
 
     Private Shared Sub AddRow(markIn As String, markOut As String, location As String, scene As String, recordType As String, episode As String, day As String,
                               candidate1 As String, clipName As String, diskName As String, diskType As String, description As String)
-        Db.Execute("insert into tblspotinfo (diskname, filename, timemarkin, timemarkout, timestart, `end`, location, scenedescription, recordtype, episode, shootingday, kandidaat1, kandidaat2, clipname, stickerdiskname, disktype, extendeddescription, duration, inouttime) " &
-                   "values ('e', concat(@p8, '.MXF'), @p0, @p1, @p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, 'Nee', @p8, @p9, @p10, @p11, '00:00:10:00', '')",
-                   markIn, markOut, location, scene, recordType, episode, day, candidate1, clipName, diskName, diskType, description)
+        ' Each row holds a thumbnail, a PNG image, as Save & Next stores one.
+        Dim thumbnail As New MemoryStream
+        Dim image As New Bitmap(8, 6)
+        image.Save(thumbnail, Imaging.ImageFormat.Png)
+        Db.Execute("insert into tblspotinfo (diskname, filename, timemarkin, timemarkout, timestart, `end`, location, scenedescription, recordtype, episode, shootingday, kandidaat1, kandidaat2, clipname, stickerdiskname, disktype, extendeddescription, duration, inouttime, thumbnail) " &
+                   "values ('e', concat(@p8, '.MXF'), @p0, @p1, @p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, 'Nee', @p8, @p9, @p10, @p11, '00:00:10:00', '', @p12)",
+                   markIn, markOut, location, scene, recordType, episode, day, candidate1, clipName, diskName, diskType, description, thumbnail.ToArray())
     End Sub
 
     Private Function Refresh() As String()
         Ui.Click(report, "btnRefresh")
+        ' The grid lists exactly the table's rows after every refresh, not only every second one.
+        Assert.Equal(report.dataTableReport.Rows.Count, Ui.Find(Of DataGrid)(report, "DataGrid").VisibleRowCount)
         Return report.dataTableReport.Rows.Cast(Of DataRow).Select(Function(row) row("ClipName").ToString).ToArray()
     End Function
 
@@ -142,20 +148,16 @@ Public Class ReportTests
                    format.SelectedIndex = 4
                    Ui.Expect(Ui.ChooseFile(Path.Combine(folder, "log.csv")))
                    Ui.Click(report, "btnExport")
-                   Assert.Contains("Opening", File.ReadAllText(Path.Combine(folder, "log.csv")))
+                   Assert.Equal(4, File.ReadAllLines(Path.Combine(folder, "log.csv")).Length)
 
                    format.SelectedIndex = 1
                    Ui.Expect(Ui.ChooseFile(Path.Combine(folder, "log.wswmm")))
                    Ui.Click(report, "btnExport")
-                   Assert.Contains("Closing", File.ReadAllText(Path.Combine(folder, "log.wswmm")))
+                   Assert.Equal(4, File.ReadAllLines(Path.Combine(folder, "log.wswmm")).Length)
 
                    format.SelectedIndex = 3
                    Ui.Expect(Ui.ChooseFile(Path.Combine(folder, "log.xls")))
-                   Try
-                       Ui.Click(report, "btnExport")
-                   Catch ex As System.ComponentModel.Win32Exception
-                       ' Opening the written file is the desktop's part; Mono here can't open it.
-                   End Try
+                   Ui.Click(report, "btnExport")
                    Assert.Contains("<td>Middle</td>", File.ReadAllText(Path.Combine(folder, "log.xls")))
 
                    format.SelectedIndex = 2
