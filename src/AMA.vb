@@ -234,6 +234,7 @@ Public Class AMA
                 Me.InsertDiskName(diskGUID, dlg.DiskName, userName)
                 _diskName = dlg.DiskName
             End If
+            dlg.Dispose()
         End If
         Return _diskName
     End Function

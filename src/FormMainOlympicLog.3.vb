@@ -70,7 +70,7 @@ Partial Public Class FormMainOlympicLog
 
     End Sub
 
-    Private Sub InsertTimeCode()
+    Private Function InsertTimeCode() As Boolean
         If SelectedFile.Length > 0 Then
             Cursor = Cursors.WaitCursor
             Dim InOutTime As String = timeCodeInstance.substractTimeCodes(txtMarkOut.Text, txtMarkIn.Text, 25, timeCodeFormat.asTimeCode)
@@ -96,13 +96,13 @@ Partial Public Class FormMainOlympicLog
             myCommand.Parameters.AddWithValue("?scenedescription", cbxScene.Text)
             myCommand.Parameters.AddWithValue("?recordtype", cbxRecordType.Text)
 
-            ' Replace the single quote in the text by the double apostrophe to avoid the MySQL error on single ticks
+            ' The description goes in as a parameter, so an apostrophe is stored as typed.
             If rtbExtendedDescription.Text.Trim = DefaultDescriptionText Then
                 ' An untouched description is stored as a single space instead of the placeholder
                 ' text.
                 myCommand.Parameters.AddWithValue("?extendeddescription", " ")
             Else
-                myCommand.Parameters.AddWithValue("?extendedDescription", rtbExtendedDescription.Text.Replace("'", "''"))
+                myCommand.Parameters.AddWithValue("?extendedDescription", rtbExtendedDescription.Text)
             End If
 
             myCommand.Parameters.AddWithValue("?thumbnail", GetVideoThumbnail)
@@ -229,10 +229,13 @@ Partial Public Class FormMainOlympicLog
                 myCommand.ExecuteNonQuery()
             Catch ex As MySqlException
                 MsgBox("There was an error updating the database: " & ex.Message, MsgBoxStyle.OkOnly)
+                Return False
             Catch ex As SystemException
                 MessageBox.Show(ex.Message)
+                Return False
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
+                Return False
             Finally
                 ' Close runs even when Open failed, and it also restores the cursor set at the
                 ' start.
@@ -240,14 +243,15 @@ Partial Public Class FormMainOlympicLog
                 Cursor = Cursors.Default
             End Try
 
-            ' The marks are reset whether or not the insert succeeded, because errors are only
-            ' shown and not rethrown, so a failed save also clears the marks.
+            ' The marks are reset only after the insert succeeded; a failed save returns False
+            ' above and keeps the segment on screen.
             txtMarkIn.Text = DefaultMarkTime
             txtMarkIn.ForeColor = System.Drawing.Color.DarkGray
             txtMarkOut.Text = DefaultMarkTime
             txtMarkOut.ForeColor = System.Drawing.Color.DarkGray
         End If
-    End Sub
+        Return True
+    End Function
 
     Private Sub LoadRecordType()
         ' Adds all records to the combobox
@@ -315,6 +319,7 @@ Partial Public Class FormMainOlympicLog
     Private Sub btnStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
         If SelectedFile <> String.Empty Then
             quickTimePlayer.Movie.Stop()
+            buttonPlay.Text = "Play"
             Me.Timer.Enabled = False
         End If
     End Sub
@@ -343,7 +348,7 @@ Partial Public Class FormMainOlympicLog
             DatasetIndex = RecordArray(0)
 
             ' Fill the fields with the next record
-            Dim spotID As Integer = Convert.ToInt16(Me.ListViewSpots.Items(DatasetIndex).SubItems(5).Text)
+            Dim spotID As Integer = Convert.ToInt32(Me.ListViewSpots.Items(DatasetIndex).SubItems(5).Text)
             FillSpotDatarows(spotID, DatasetIndex + 1)
 
         Else
@@ -367,7 +372,7 @@ Partial Public Class FormMainOlympicLog
                     DatasetIndex = 0
                 End If
                 ' Fill the fields with the previous record
-                Dim spotID As Integer = Convert.ToInt16(Me.ListViewSpots.Items(DatasetIndex).SubItems(5).Text)
+                Dim spotID As Integer = Convert.ToInt32(Me.ListViewSpots.Items(DatasetIndex).SubItems(5).Text)
                 FillSpotDatarows(spotID, DatasetIndex + 1)
 
             Else
@@ -386,8 +391,11 @@ Partial Public Class FormMainOlympicLog
             If TextBoxClipName.Text = DefaultClipNameText Or TextBoxClipName.Text.Length = 0 Or txtMarkIn.Text = DefaultMarkTime Or txtMarkOut.Text = DefaultMarkTime Or cbxLocation.Text = DefaultLocation Or cbxScene.Text = DefaultScene Or cbxRecordType.Text = DefaultRecordType Or cbxEpisode.Text = DefaultEpisode Or cbxDay.Text = DefaultDay Then
                 MessageBox.Show("The clipname, or one or more masterdata fields are empty", " Field empty", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Else
-                ' First write timecodes and data
-                InsertTimeCode()
+                ' First write timecodes and data; a failed insert leaves the segment as entered.
+                If Not InsertTimeCode() Then
+                    Cursor = Cursors.Default
+                    Exit Sub
+                End If
                 defaultData.Update(cbxLocation.Text, cbxScene.Text, cbxRecordType.Text, cbxEpisode.Text, cbxDay.Text, TextBoxClipName.Text, cbx1.Checked, cbx2.Checked, cbx3.Checked, cbx4.Checked, _
                                     cbx5.Checked, cbx6.Checked, cbx7.Checked, cbx8.Checked, cbx9.Checked, cbx10.Checked, cbx11.Checked, cbx12.Checked, cbx13.Checked, cbx14.Checked, _
                                     cbx15.Checked, cbx16.Checked)
@@ -445,8 +453,9 @@ Partial Public Class FormMainOlympicLog
                     txtMarkOut.Text = DefaultMarkTime
                     txtMarkOut.ForeColor = System.Drawing.Color.DarkGray
                 End If
+            Else
+                txtMarkOut.ForeColor = System.Drawing.Color.Red
             End If
-            txtMarkOut.ForeColor = System.Drawing.Color.Red
             ' The caption is reset along with the pause so that the Play button toggles correctly
             ' afterwards.
             quickTimePlayer.Movie.Pause()
@@ -469,8 +478,11 @@ Partial Public Class FormMainOlympicLog
                 ' The Tag holds the slider position from btnMarkOut and is put back into
                 ' txtMarkIn.Tag as a string.
                 Dim TempMarkInTag As String = txtMarkOut.Tag
-                ' First write timecodes and data
-                InsertTimeCode()
+                ' First write timecodes and data; a failed insert leaves the segment as entered.
+                If Not InsertTimeCode() Then
+                    Cursor = Cursors.Default
+                    Exit Sub
+                End If
                 defaultData.Update(cbxLocation.Text, cbxScene.Text, cbxRecordType.Text, cbxEpisode.Text, cbxDay.Text, TextBoxClipName.Text, cbx1.Checked, cbx2.Checked, cbx3.Checked, cbx4.Checked, _
                                     cbx5.Checked, cbx6.Checked, cbx7.Checked, cbx8.Checked, cbx9.Checked, cbx10.Checked, cbx11.Checked, cbx12.Checked, cbx13.Checked, cbx14.Checked, _
                                     cbx15.Checked, cbx16.Checked)

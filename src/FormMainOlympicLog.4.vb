@@ -28,7 +28,7 @@ Partial Public Class FormMainOlympicLog
 
       ' The prompt shows the id from lblID, and that same id is the record updated.
       If MessageBox.Show(String.Format("Are you sure you want to update the selected record? (nr: {0})", Me.lblID.Text), "Update record?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-         updateID = System.Convert.ToInt16(lblID.Text)
+         updateID = System.Convert.ToInt32(lblID.Text)
          Call UpdateSpotRecord(updateID)
          ' After saving, the dataset is reloaded by file name only (no folder) so the form shows
          ' the stored values.
@@ -89,7 +89,7 @@ Partial Public Class FormMainOlympicLog
          If rtbExtendedDescription.Text.Trim = DefaultDescriptionText Then
             sqlCmd.Parameters.AddWithValue("?extendeddescription", " ")
          Else
-            sqlCmd.Parameters.AddWithValue("?extendedDescription", rtbExtendedDescription.Text.Replace("'", "''"))
+            sqlCmd.Parameters.AddWithValue("?extendedDescription", rtbExtendedDescription.Text)
          End If
 
          ' Candidates are stored as the strings "Ja" or "Nee", never as booleans. Anything reading
@@ -430,7 +430,7 @@ Partial Public Class FormMainOlympicLog
    End Sub
 
    Private Sub rtbExtendedDescription_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-      If e.KeyChar = CStr(Keys.ControlKey) & CStr(Keys.T) Then
+      If e.KeyChar = ChrW(20) Then
          rtbExtendedDescription.Text = rtbExtendedDescription.Text & " " & currentTimeCode & " "
       End If
    End Sub

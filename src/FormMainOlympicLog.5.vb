@@ -91,17 +91,19 @@ Public Partial Class FormMainOlympicLog
             End If
 
             graphics = Me.CreateGraphics
-            image = New Bitmap(Me.Width, Me.Height)
-            DrawToBitmap(image, New Rectangle(quickTimePlayer.Left, quickTimePlayer.Top, quickTimePlayer.Width, quickTimePlayer.Height))
+            image = New Bitmap(quickTimePlayer.Width, quickTimePlayer.Height)
+            quickTimePlayer.DrawToBitmap(image, New Rectangle(0, 0, quickTimePlayer.Width, quickTimePlayer.Height))
             image.Save(Path.Combine(mxfSingleton.TempDir, tempThumbFileName))
 
             Using ms As New MemoryStream()
                 image.Save(ms, System.Drawing.Imaging.ImageFormat.Png)
+                image.Dispose()
+                graphics.Dispose()
                 Return ms.ToArray()
             End Using
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Function

@@ -39,7 +39,13 @@ Public Class FrmAddStemTableRecord
         Me.Cursor = Cursors.WaitCursor
         If StemtableEdit = StemTable.User Then
             sqlString = "insert into tblUsers(username, password) values(@value, @password)"
-            dbcomm.Parameters.AddWithValue("@password", Me.txtPassword.Text.Trim())
+            ' The password is kept salted and hashed (PBKDF2), stored as "salt:hash" in Base64.
+            Dim salt(15) As Byte
+            Using random As New System.Security.Cryptography.RNGCryptoServiceProvider
+                random.GetBytes(salt)
+            End Using
+            Dim hash As Byte() = New System.Security.Cryptography.Rfc2898DeriveBytes(Me.txtPassword.Text.Trim(), salt, 10000, System.Security.Cryptography.HashAlgorithmName.SHA256).GetBytes(32)
+            dbcomm.Parameters.AddWithValue("@password", Convert.ToBase64String(salt) & ":" & Convert.ToBase64String(hash))
         ElseIf StemtableEdit = StemTable.Scene Then
             sqlString = "insert into tblScene(SceneDescription) values(@value)"
         ElseIf StemtableEdit = StemTable.RecordType Then
@@ -63,10 +69,13 @@ Public Class FrmAddStemTableRecord
             dbcomm.ExecuteNonQuery()
         Catch ex As MySql.Data.MySqlClient.MySqlException
             MsgBox("There was an error updating the database: " & ex.Message)
+            Me.DialogResult = DialogResult.None
         Catch ex As SystemException
             MessageBox.Show(ex.Message)
+            Me.DialogResult = DialogResult.None
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            Me.DialogResult = DialogResult.None
         Finally
             dbconn.Close()
             Me.Cursor = Cursors.Default

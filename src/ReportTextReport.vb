@@ -24,7 +24,7 @@ Public Class ReportTextReport
             lines.Add(String.Format("{0, 30}", "ClipName") + String.Format("{0, 40}", "FileName") + String.Format("{0,40}", "StickerDiskname"))
             lines.Add(String.Format("{0, 30}", dt.Rows(i)("ClipName")) + String.Format("{0, 40}", dt.Rows(i)("FileName")) + String.Format("{0,40}", dt.Rows(i)("StickerDiskname")))
             lines.Add("Beschrijving")
-            lines.Add(dt.Rows(i)("ExtendedDescription"))
+            lines.Add(dt.Rows(i)("ExtendedDescription").ToString)
 
             lines.Add("*******************************************************************************************************************")
             lines.Add("")

@@ -67,8 +67,7 @@ Public Class TimeCode
 
         extractRawTimeCode()
         extractFramesPerSecond()                                'important: must be done before the conversion!
-        ' Its result is not used in the frame count. It reloads the file and refreshes _duration
-        ' and _timeCode.
+        ' Its result is not used in the frame count. It reloads the file and refreshes _duration.
         extractDuration()
 
 
@@ -419,10 +418,9 @@ Public Class TimeCode
 
         converted = (hh + ":" + mm + ":" + ss + ":" + ff)
 
-        ' Every successful conversion is stored here, including durations passed in by
-        ' extractDuration and extractFramesPerSecond. A later call without an argument returns the
-        ' last value converted, which is not always the start timecode.
-        _timeCode = converted
+        ' Only the object's own start timecode is stored here; durations passed in by
+        ' extractDuration and extractFramesPerSecond are returned without replacing it.
+        If rawTimeCode = _rawTimeCode Then _timeCode = converted
 
         Return converted
     End Function
@@ -498,8 +496,7 @@ Public Class TimeCode
         xmlFile.XmlResolver = Nothing
         xmlFile.Load(tPathToXMLFile)
 
-        ' The duration is read here too, which refreshes _duration and, for an 8-character value,
-        ' _timeCode.
+        ' The duration is read here too, which refreshes _duration.
         XmlString = CrawlXmlNodes(xmlFile.ChildNodes, "Duration", "value")
         d = convertToTimeCode(XmlString)
 

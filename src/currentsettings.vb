@@ -18,7 +18,7 @@ Public Class RegistryAccess
     Public Shared Function GetStringRegistryValue(ByVal key As String, ByVal subkey As String, ByVal defaultValue As String) As String
         Dim returnString As String = defaultValue
         Try
-            Dim regKey As RegistryKey = Registry.CurrentUser.OpenSubKey(SOFTWARE_KEY, False).OpenSubKey("OlympicLog").OpenSubKey("OlympicLog", False)
+            Dim regKey As RegistryKey = Registry.CurrentUser.OpenSubKey(SOFTWARE_KEY, False)?.OpenSubKey("OlympicLog")?.OpenSubKey("OlympicLog", False)?.OpenSubKey(key, False)
             If regKey IsNot Nothing Then
                 For Each name As String In regKey.GetValueNames()
                     If name = subkey Then returnString = CType(regKey.GetValue(name), String)
@@ -32,7 +32,7 @@ Public Class RegistryAccess
         End Try
     End Function
     Public Shared Sub SetStringRegistryValue(ByVal key As String, ByVal subkey As String, ByVal stringValue As String)
-        Dim regKey As RegistryKey = Registry.CurrentUser.OpenSubKey(SOFTWARE_KEY, True).OpenSubKey("OlympicLog").OpenSubKey("OlympicLog", True)
+        Dim regKey As RegistryKey = Registry.CurrentUser.OpenSubKey(SOFTWARE_KEY, True)?.OpenSubKey("OlympicLog")?.OpenSubKey("OlympicLog", True)
         If regKey IsNot Nothing Then
             Dim newKey As RegistryKey = regKey.OpenSubKey(key, True)
             If newKey IsNot Nothing Then newKey.SetValue(subkey, stringValue)

@@ -415,7 +415,7 @@ Partial Class FrmReport
         '
         Me.MTextBoxUntilTimeCode.BackColor = System.Drawing.Color.LightGray
         Me.MTextBoxUntilTimeCode.Location = New System.Drawing.Point(21, 104)
-        Me.MTextBoxUntilTimeCode.Mask = "99:99:99:99"
+        Me.MTextBoxUntilTimeCode.Mask = "00:00:00:00"
         Me.MTextBoxUntilTimeCode.Name = "MTextBoxUntilTimeCode"
         Me.MTextBoxUntilTimeCode.Size = New System.Drawing.Size(100, 20)
         Me.MTextBoxUntilTimeCode.TabIndex = 18

@@ -19,6 +19,8 @@ Public Class FrmReport
     Dim MouseX As Integer
     Dim MouseY As Integer
     Private LikeString As String
+    ' The candidateindex of each CheckedListBox item, which numbers its kandidaat column.
+    Private candidateIndexes As New List(Of Integer)
 
     ''' <summary>
     ''' Loads all filter lists before EnableButtons, so export and print start disabled while the
@@ -181,8 +183,13 @@ Public Class FrmReport
                 Try
                     Dim _convertor As New CSVConvertor
                     _convertor.Convert(Me.dataTableReport, SaveFileDialog.FileName)
-                    Process.Start(SaveFileDialog.FileName)
+                    ' Only a failed export is reported; a file that nothing opens stays written.
+                    Try
+                        Process.Start(SaveFileDialog.FileName)
+                    Catch ex As Exception
+                    End Try
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message)
                 End Try
             End If
         ElseIf cbxExportType.Text.ToLower.IndexOf("wswmm") > -1 Then
@@ -193,8 +200,13 @@ Public Class FrmReport
 
                     Dim _convertor As New WSWMMConvertor()
                     _convertor.Convert(Me.dataTableReport, SaveFileDialog.FileName)
-                    Process.Start(SaveFileDialog.FileName)
+                    ' Only a failed export is reported; a file that nothing opens stays written.
+                    Try
+                        Process.Start(SaveFileDialog.FileName)
+                    Catch ex As Exception
+                    End Try
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message)
                 End Try
             End If
 
@@ -352,7 +364,7 @@ Public Class FrmReport
         Try
             With connection
                 .ConnectionString = DatabaseConnectionString
-                Dim command As New MySqlDataAdapter("SELECT Candidatename from tblCandidates order by candidateIndex asc", connection)
+                Dim command As New MySqlDataAdapter("SELECT Candidatename, candidateIndex from tblCandidates order by candidateIndex asc", connection)
                 Dim x As New MySqlCommandBuilder(command)
 
                 Dim locationTable As New DataTable
@@ -361,7 +373,10 @@ Public Class FrmReport
                 If locationTable.Rows.Count > 0 Then
                     For i = 0 To locationTable.Rows.Count - 1
                         ' Blank candidate names are not added to the list.
-                        If locationTable.Rows(i)("Candidatename").ToString.Length > 0 Then Me.CheckedListBox.Items.Add(locationTable.Rows(i)("Candidatename"), False)
+                        If locationTable.Rows(i)("Candidatename").ToString.Length > 0 Then
+                            Me.CheckedListBox.Items.Add(locationTable.Rows(i)("Candidatename"), False)
+                            candidateIndexes.Add(CInt(locationTable.Rows(i)("candidateIndex")))
+                        End If
                     Next
                 End If
             End With
@@ -480,10 +495,9 @@ Public Class FrmReport
         Dim connection As MySqlConnection
         Try
 
-            ' Item position i maps to column kandidaat(i + 1), so the order of CheckedListBox
-            ' items must match the column numbering. LoadCandidates fills the list by
-            ' candidateIndex ascending. Only the integer index goes into the SQL text, so no user
-            ' input is concatenated here.
+            ' Item position i maps to column kandidaat(candidateIndexes(i)), the candidateindex
+            ' LoadCandidates kept for that item, so skipped blank names shift no column. Only the
+            ' integer index goes into the SQL text, so no user input is concatenated here.
             For indexCandidate As Integer = 0 To CheckedListBox.Items.Count - 1
                 Dim isChecked As CheckState
                 isChecked = Me.CheckedListBox.GetItemCheckState(indexCandidate)
@@ -491,7 +505,7 @@ Public Class FrmReport
                 If isChecked = CheckState.Checked Then
                     ' Each checked candidate adds a condition, so all checked candidates must be
                     ' 'Ja' on the same record.
-                    timeINDays = timeINDays & " AND kandidaat" & indexCandidate + 1 & " = '" & "Ja" & "'"
+                    timeINDays = timeINDays & " AND kandidaat" & candidateIndexes(indexCandidate) & " = '" & "Ja" & "'"
                 End If
 
             Next
@@ -608,6 +622,11 @@ Public Class FrmReport
 
             connection.Close()
         Catch ex As Exception
+            ' The table was emptied above, so export and print are switched off with the error.
+            EnableButtons()
+            MessageBox.Show(ex.Message)
+        Finally
+            If connection IsNot Nothing Then connection.Close()
         End Try
     End Sub
 
@@ -680,6 +699,7 @@ Public Class FrmReport
 
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         Finally
             btnPrint.Enabled = True
             Me.Cursor = Cursors.Default
@@ -688,7 +708,7 @@ Public Class FrmReport
 
     Private Sub DataGrid_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGrid.DoubleClick
 
-        If Me.cbxShowDescription.Checked Then
+        If Me.cbxShowDescription.Checked AndAlso DataGrid.DataSource IsNot Nothing Then
 
             Dim screen As New FrmDescription
 
@@ -697,7 +717,7 @@ Public Class FrmReport
             Dim bindingManagerBase As CurrencyManager = CType(BindingContext.Item(DataGrid.DataSource, DataGrid.DataMember), CurrencyManager)
             Dim dataView As DataView = CType(bindingManagerBase.List, DataView)
             Dim drv As DataRow = dataView(bindingManagerBase.Position).Row
-            Dim description As String = CStr(drv.Item("ExtendedDescription"))
+            Dim description As String = drv.Item("ExtendedDescription").ToString
 
             screen.Description = description
             screen.TitleBar = " Description for: ID: " & drv.Item("ID") & "  " & drv.Item("filename") & "/ MarkIn:" & drv.Item("TimeMarkIn") & "/ MarkOut:" & drv.Item("TimeMarkOut")

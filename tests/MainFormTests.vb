@@ -157,6 +157,10 @@ Public Class MainFormTests
                    Assert.Equal(2, Ui.All(Of SpotterMarker)(form).Count)
                    Assert.True(Ui.Find(Of Button)(form, "buttonPlay").Enabled)
                End Sub)
+        ' Reading the frame count first leaves the start time code in place, not the duration.
+        Dim clipTimeCode As New TimeCode(Path.Combine(card.Root, "Clip", "C0001.MXF"))
+        clipTimeCode.obtainTimeCodeInFrames()
+        Assert.Equal("10:00:00:00", clipTimeCode.obtainTimeCode())
     End Sub
 
     <Fact>
@@ -243,7 +247,19 @@ Public Class MainFormTests
                    ChooseLookups()
                    TypeClipName("Opening")
                    Ui.Find(Of CheckBox)(form, "cbx1").Checked = True
-                   Ui.Find(Of TextBox)(form, "rtbExtendedDescription").Text = "Boat at sunset"
+                   Ui.Find(Of TextBox)(form, "rtbExtendedDescription").Text = "Anna's boat at sunset"
+                   ' A failed insert shows the error and keeps the segment as entered.
+                   Db.Execute("rename table tblspotinfo to tblspotinfo_away")
+                   Try
+                       Ui.Expect(Ui.Press("OK"))
+                       Ui.Click(form, "ButtonSaveNext")
+                   Finally
+                       Db.Execute("rename table tblspotinfo_away to tblspotinfo")
+                   End Try
+                   Assert.Equal(1, Ui.Dialogs.Count)
+                   Assert.Equal("10:00:01:00", Text("txtMarkIn"))
+                   Assert.Equal("Opening", Text("TextBoxClipName"))
+                   Assert.Equal("Beach", Text("cbxLocation"))
                    Ui.Click(form, "ButtonSaveNext")
                    Dim row As DataRow = Db.Query("select * from tblspotinfo").Rows(0)
                    Assert.Equal("10:00:01:00", row("timemarkin"))
@@ -258,9 +274,11 @@ Public Class MainFormTests
                    Assert.Equal("Beach", row("location"))
                    Assert.Equal("Ja", row("kandidaat1"))
                    Assert.Equal("Nee", row("kandidaat2"))
-                   Assert.Equal("Boat at sunset", row("extendeddescription"))
+                   Assert.Equal("Anna's boat at sunset", row("extendeddescription"))
                    Assert.Equal("logger", row("username"))
-                   Assert.NotEqual(DBNull.Value, row("thumbnail"))
+                   Using thumbnail As Image = Image.FromStream(New MemoryStream(CType(row("thumbnail"), Byte())))
+                       Assert.Equal(Ui.Find(Of Control)(form, "quickTimePlayer").Size, thumbnail.Size)
+                   End Using
                    Assert.Equal(1, Ui.Find(Of ListView)(form, "ListViewSpots").Items.Count)
                    Assert.Equal("<location>", Text("cbxLocation"))
                    Assert.Equal("00:00:00:00", Text("txtMarkIn"))
@@ -295,6 +313,8 @@ Public Class MainFormTests
 
     <Fact>
     Public Sub SegmentsAreReviewedUpdatedDeletedAndCleared()
+        ' Ids past 32767, as a long log reaches.
+        Db.Execute("alter table tblspotinfo auto_increment = 40000")
         Ui.Run(Sub()
                    LoadClip()
                    LogSegment(1, 2, "First")
@@ -320,10 +340,13 @@ Public Class MainFormTests
 
                    Dim id As String = Text("lblID")
                    TypeClipName("First, renamed")
+                   Ui.Find(Of TextBox)(form, "rtbExtendedDescription").Text = "Bram's cut"
                    Ui.Expect(Ui.Press("Yes"))
                    Ui.Click(form, "ButtonUpdate")
                    Assert.Equal({"Update record?"}, Ui.Dialogs)
-                   Assert.Equal("First, renamed", Db.Query("select clipname from tblspotinfo where id = " & id).Rows(0)(0))
+                   Dim updated As DataRow = Db.Query("select clipname, extendeddescription from tblspotinfo where id = " & id).Rows(0)
+                   Assert.Equal("First, renamed", updated("clipname"))
+                   Assert.Equal("Bram's cut", updated("extendeddescription"))
 
                    spots.Items(2).Selected = True
                    Dim deleted As String = Text("lblID")
@@ -421,7 +444,10 @@ Public Class MainFormTests
                                  Ui.Fill("txtInput", "Eva", "Save")(dialog)
                              End Sub)
                    Ui.Click(form, "btnNew")
-                   Assert.Equal("secret", Db.Query("select password from tblusers where username = 'Eva'").Rows(0)(0))
+                   ' The password is kept as a salt and its PBKDF2 hash, not as typed.
+                   Dim stored As String() = Db.Query("select password from tblusers where username = 'Eva'").Rows(0)(0).ToString.Split(":"c)
+                   Dim hash As Byte() = New Security.Cryptography.Rfc2898DeriveBytes("secret", Convert.FromBase64String(stored(0)), 10000, Security.Cryptography.HashAlgorithmName.SHA256).GetBytes(32)
+                   Assert.Equal(Convert.ToBase64String(hash), stored(1))
                    Assert.Equal({"Eva"}, list.Items.Cast(Of String))
                End Sub)
     End Sub

@@ -10,6 +10,8 @@ Public Class ReportTests
 
     Public Sub New()
         Db.Reset()
+        ' A blank first candidate: the list starts at Bram, whose ticks are in kandidaat2.
+        Db.Execute("update tblcandidates set candidatename = '' where candidateindex = 1")
         Db.Execute("insert into tbldiskname values ('Disc one', 'GUID-1', 'logger'), ('Disc two', 'GUID-2', 'logger')")
         AddRow("10:00:01:00", "10:00:03:00", "Beach", "Interview", "Live", "E1", "Day 1", "Ja", "Opening", "Disc one", "ex", "A boat at sunset")
         AddRow("11:00:01:00", "11:00:05:00", "Studio", "Talk", "Tape", "E2", "Day 2", "Nee", "Closing", "Disc two", "p2", "Harbour at night, no boat")
@@ -28,14 +30,14 @@ Public Class ReportTests
     End Sub
 
     Private Shared Sub AddRow(markIn As String, markOut As String, location As String, scene As String, recordType As String, episode As String, day As String,
-                              candidate1 As String, clipName As String, diskName As String, diskType As String, description As String)
+                              candidate2 As String, clipName As String, diskName As String, diskType As String, description As String)
         ' Each row holds a thumbnail, a PNG image, as Save & Next stores one.
         Dim thumbnail As New MemoryStream
         Dim image As New Bitmap(8, 6)
         image.Save(thumbnail, Imaging.ImageFormat.Png)
-        Db.Execute("insert into tblspotinfo (diskname, filename, timemarkin, timemarkout, timestart, `end`, location, scenedescription, recordtype, episode, shootingday, kandidaat1, kandidaat2, clipname, stickerdiskname, disktype, extendeddescription, duration, inouttime, thumbnail) " &
+        Db.Execute("insert into tblspotinfo (diskname, filename, timemarkin, timemarkout, timestart, `end`, location, scenedescription, recordtype, episode, shootingday, kandidaat2, kandidaat1, clipname, stickerdiskname, disktype, extendeddescription, duration, inouttime, thumbnail) " &
                    "values ('e', concat(@p8, '.MXF'), @p0, @p1, @p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, 'Nee', @p8, @p9, @p10, @p11, '00:00:10:00', '', @p12)",
-                   markIn, markOut, location, scene, recordType, episode, day, candidate1, clipName, diskName, diskType, description, thumbnail.ToArray())
+                   markIn, markOut, location, scene, recordType, episode, day, candidate2, clipName, diskName, diskType, description, thumbnail.ToArray())
     End Sub
 
     Private Function Refresh() As String()
@@ -88,6 +90,13 @@ Public Class ReportTests
                    Assert.Equal({"Opening", "Middle"}, Refresh())
                    Ui.Find(Of TextBox)(report, "TextboxSearch").Text = "boat, sunset"
                    Assert.Equal({"Opening"}, Refresh())
+
+                   ' A refresh that can't reach the server says so and switches export and print off.
+                   report.DatabaseConnectionString = "server=127.0.0.1;port=1;database=olympiclog;SslMode=None"
+                   Ui.Expect(Ui.Press("OK"))
+                   Assert.Empty(Refresh())
+                   Assert.Equal(1, Ui.Dialogs.Count)
+                   Assert.False(Ui.Find(Of Button)(report, "btnExport").Enabled)
                End Sub)
     End Sub
 
@@ -109,9 +118,12 @@ Public Class ReportTests
     <Fact>
     Public Sub TheDescriptionWindowShowsTheRowWithItsSearchWordsHighlighted()
         Ui.Run(Sub()
+                   ' Before any refresh the grid holds nothing, and a double-click opens nothing.
+                   Ui.Find(Of CheckBox)(report, "cbxShowDescription").Checked = True
+                   Ui.Raise(Ui.Find(Of DataGrid)(report, "DataGrid"), "OnDoubleClick")
+                   Assert.Null(Ui.OpenForm(Of FrmDescription)())
                    Ui.Find(Of TextBox)(report, "TextboxSearch").Text = "boat"
                    Refresh()
-                   Ui.Find(Of CheckBox)(report, "cbxShowDescription").Checked = True
                    Ui.Raise(Ui.Find(Of DataGrid)(report, "DataGrid"), "OnDoubleClick")
                    Dim description As FrmDescription = Ui.OpenForm(Of FrmDescription)()
                    Dim box As RichTextBox = Ui.Find(Of RichTextBox)(description, "rtbExtendedDescription")
@@ -171,11 +183,17 @@ Public Class ReportTests
     End Sub
 
     <Fact>
-    Public Sub PrintAndTextReportsRecomputeTheDurations()
+    Public Sub PrintAndTextReportsRecomputeTheDurationsAndTakeAnEmptyDescription()
         File.Delete("Spotlog.pdf")
         File.Delete("Spotlog.txt")
+        Db.Execute("update tblspotinfo set extendeddescription = null where clipname = 'Middle'")
         Ui.Run(Sub()
                    Refresh()
+                   Dim grid As DataGrid = Ui.Find(Of DataGrid)(report, "DataGrid")
+                   grid.CurrentRowIndex = 2
+                   Ui.Find(Of CheckBox)(report, "cbxShowDescription").Checked = True
+                   Ui.Raise(grid, "OnDoubleClick")
+                   Assert.Equal("", Ui.Find(Of RichTextBox)(Ui.OpenForm(Of FrmDescription)(), "rtbExtendedDescription").Text)
                    Ui.Click(report, "btnPrint")
                    Assert.Equal(3, PdfSharp.Pdf.IO.PdfReader.Open("Spotlog.pdf", PdfSharp.Pdf.IO.PdfDocumentOpenMode.Import).PageCount)
                    Assert.Equal("00:00:02:00", report.dataTableReport.Rows(0)("duration"))

@@ -17,6 +17,15 @@ Public Class StartTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub RegistrySettingsGiveTheDefaultOnAFirstRunThenTheStoredValue()
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\OlympicLog", False)
+        Assert.Equal("none", OlympicLog.RegistryAccess.GetStringRegistryValue("Paths", "Card", "none"))
+        Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\OlympicLog\OlympicLog\Paths").Close()
+        OlympicLog.RegistryAccess.SetStringRegistryValue("Paths", "Card", "/media/card")
+        Assert.Equal("/media/card", OlympicLog.RegistryAccess.GetStringRegistryValue("Paths", "Card", "none"))
+    End Sub
+
     Private Shared Function WindowTitles() As String
         Dim list As New ProcessStartInfo("xwininfo", "-root -tree") With {.UseShellExecute = False, .RedirectStandardOutput = True}
         Using process As Process = Process.Start(list)
