@@ -60,7 +60,7 @@ Partial Class FrmAddStemTableRecord
         'btnSave
         '
         Me.btnSave.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnSave.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.btnSave.DialogResult = System.Windows.Forms.DialogResult.None
         Me.btnSave.Location = New System.Drawing.Point(136, 16)
         Me.btnSave.Name = "btnSave"
         Me.btnSave.Size = New System.Drawing.Size(75, 27)

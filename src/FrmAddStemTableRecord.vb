@@ -30,6 +30,8 @@ Public Class FrmAddStemTableRecord
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         If Me.txtInput.Text.Length > 0 Then
             Me.Insert()
+        Else
+            Me.DialogResult = DialogResult.OK
         End If
     End Sub
     Private Sub Insert()
@@ -67,15 +69,14 @@ Public Class FrmAddStemTableRecord
         Try
             dbconn.Open()
             dbcomm.ExecuteNonQuery()
+            ' Only a stored record closes the window as saved; after an error it stays open.
+            Me.DialogResult = DialogResult.OK
         Catch ex As MySql.Data.MySqlClient.MySqlException
             MsgBox("There was an error updating the database: " & ex.Message)
-            Me.DialogResult = DialogResult.None
         Catch ex As SystemException
             MessageBox.Show(ex.Message)
-            Me.DialogResult = DialogResult.None
         Catch ex As Exception
             MessageBox.Show(ex.Message)
-            Me.DialogResult = DialogResult.None
         Finally
             dbconn.Close()
             Me.Cursor = Cursors.Default
