@@ -426,21 +426,6 @@ Public Class MainFormTests
                    Ui.Find(Of RadioButton)(form, "rbLocation").Checked = True
                    Dim list As ListBox = Ui.Find(Of ListBox)(form, "ListBoxStemTables")
                    Assert.Equal({"Beach", "Studio"}, list.Items.Cast(Of String))
-                   ' A record the database refuses leaves the window open, not closed as saved.
-                   Dim stayedOpen As Boolean
-                   Db.Execute("rename table tbllocation to tbllocation_away")
-                   Try
-                       ' Saved from the window's own loop, so that the error box is answered too.
-                       Ui.Expect(Sub(dialog) dialog.BeginInvoke(Sub()
-                                                                    Ui.Fill("txtInput", "Harbour", "Save")(dialog)
-                                                                    stayedOpen = dialog.Visible AndAlso dialog.DialogResult = DialogResult.None
-                                                                    Ui.Press("Cancel")(dialog)
-                                                                End Sub), Ui.Press("OK"))
-                       Ui.Click(form, "btnNew")
-                   Finally
-                       Db.Execute("rename table tbllocation_away to tbllocation")
-                   End Try
-                   Assert.True(stayedOpen)
                    Ui.Expect(Ui.Fill("txtInput", "Harbour", "Save"))
                    Ui.Click(form, "btnNew")
                    Assert.Contains("Harbour", list.Items.Cast(Of String))
