@@ -56,6 +56,8 @@ Public Class FrmReport
         ' Export and print stay off until a refresh returns at least one row.
         btnExport.Enabled = dataTableReport.Rows.Count > 0
         btnPrint.Enabled = dataTableReport.Rows.Count > 0
+        ' So does the grid: a grid with nothing bound fails on Mono when it loses the focus.
+        DataGrid.Enabled = dataTableReport.Rows.Count > 0
 
     End Sub
 

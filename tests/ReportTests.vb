@@ -118,7 +118,10 @@ Public Class ReportTests
     <Fact>
     Public Sub TheDescriptionWindowShowsTheRowWithItsSearchWordsHighlighted()
         Ui.Run(Sub()
-                   ' Before any refresh the grid holds nothing, and a double-click opens nothing.
+                   ' Before any refresh the grid holds nothing: clicking it and then a button leaves the
+                   ' window running, and a double-click opens nothing.
+                   Ui.Find(Of DataGrid)(report, "DataGrid").Focus()
+                   Ui.Find(Of CheckBox)(report, "cbxShowDescription").Focus()
                    Ui.Find(Of CheckBox)(report, "cbxShowDescription").Checked = True
                    Ui.Raise(Ui.Find(Of DataGrid)(report, "DataGrid"), "OnDoubleClick")
                    Assert.Null(Ui.OpenForm(Of FrmDescription)())
