@@ -118,7 +118,7 @@ Public Class ReportTests
     <Fact>
     Public Sub TheDescriptionWindowShowsTheRowWithItsSearchWordsHighlighted()
         Ui.Run(Sub()
-                   ' Before any refresh the grid holds nothing: clicking it and then a button leaves the
+                   ' Before any refresh the grid holds nothing: clicking it and then a checkbox leaves the
                    ' window running, and a double-click opens nothing.
                    Ui.Find(Of DataGrid)(report, "DataGrid").Focus()
                    Ui.Find(Of CheckBox)(report, "cbxShowDescription").Focus()
