@@ -38,7 +38,7 @@ Partial Public Class FormMainOlympicLog
          Mode = EditMode.Scroll
          Call SetColors()
          ' Re-runs the load handler directly so the player and list reflect the saved record.
-         Call btnLoad_Click_1(sender, e)
+         Call btnLoad_Click(sender, e)
       End If
    End Sub
 
@@ -256,7 +256,7 @@ Partial Public Class FormMainOlympicLog
       End If
    End Sub
 
-   Private Sub buttonFastReverse_Click_1(ByVal sender As System.Object, _
+   Private Sub buttonFastReverse_Click(ByVal sender As System.Object, _
                                          ByVal e As System.EventArgs) _
             Handles buttonFastReverse.Click
 
@@ -270,7 +270,7 @@ Partial Public Class FormMainOlympicLog
       End If
    End Sub
 
-   Private Sub buttonRewind_Click_1(ByVal sender As System.Object, _
+   Private Sub buttonRewind_Click(ByVal sender As System.Object, _
                                     ByVal e As System.EventArgs) _
             Handles buttonRewind.Click
 
@@ -366,7 +366,7 @@ Partial Public Class FormMainOlympicLog
       btnEdit.Enabled = ((ListBoxStemTables.Items.Count > 0) And btnNew.Enabled And ListBoxStemTables.SelectedItems.Count > 0)
    End Sub
 
-   Private Sub rbAction_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbScene.CheckedChanged
+   Private Sub rbScene_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbScene.CheckedChanged
       Me.Cursor = Cursors.WaitCursor
       Dim sqlConn As New MySqlConnection
       Try
@@ -435,7 +435,7 @@ Partial Public Class FormMainOlympicLog
       End If
    End Sub
 
-   Private Sub rbShooting_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbEpisode.CheckedChanged
+   Private Sub rbEpisode_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbEpisode.CheckedChanged
       Me.Cursor = Cursors.WaitCursor
       Dim sqlConn As New MySqlConnection
       Try
@@ -492,7 +492,7 @@ Partial Public Class FormMainOlympicLog
       End Try
    End Sub
 
-   Private Sub rbUsers_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbLogger.CheckedChanged
+   Private Sub rbLogger_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbLogger.CheckedChanged
       Me.Cursor = Cursors.WaitCursor
       Dim sqlConn As New MySqlConnection
       Try
@@ -563,7 +563,7 @@ Partial Public Class FormMainOlympicLog
    Private Sub RefreshAllStemtables(ByVal sender As Object, ByVal e As EventArgs)
 
       If rbScene.Checked Then
-         rbAction_CheckedChanged(sender, e)
+         rbScene_CheckedChanged(sender, e)
       End If
 
       If rbDay.Checked Then
@@ -578,11 +578,11 @@ Partial Public Class FormMainOlympicLog
       End If
 
       If rbEpisode.Checked Then
-         rbShooting_CheckedChanged(sender, e)
+         rbEpisode_CheckedChanged(sender, e)
       End If
 
       If rbLogger.Checked Then
-         rbUsers_CheckedChanged(sender, e)
+         rbLogger_CheckedChanged(sender, e)
       End If
 
       LoadScene()

@@ -161,7 +161,7 @@ Public Partial Class FormMainOlympicLog
     ''' Reads the chosen drive or card: its type, its disk id, its name from tblDiskName (asked once
     ''' for a new disk) and the folders that hold its clips.
     ''' </summary>
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Sub btnReadCard_Click(sender As Object, e As EventArgs) Handles btnReadCard.Click
         Dim drive As String = cbxDrives.Text.Trim
         If drive.Length = 0 Then Exit Sub
         If Not drive.EndsWith(Path.DirectorySeparatorChar) Then drive = drive & Path.DirectorySeparatorChar
@@ -206,7 +206,7 @@ Public Partial Class FormMainOlympicLog
         If ListBoxFiles.SelectedItem IsNot Nothing AndAlso ListBoxSubDirs.SelectedItem IsNot Nothing Then
             SelectedFile = Path.Combine(ListBoxSubDirs.SelectedItem.ToString, ListBoxFiles.SelectedItem.ToString)
             txtSelectedClip.Text = ListBoxFiles.SelectedItem.ToString
-            btnLoad_Click_1(sender, e)
+            btnLoad_Click(sender, e)
         End If
     End Sub
 
@@ -214,7 +214,7 @@ Public Partial Class FormMainOlympicLog
     ''' Loads the selected clip into the player, reads its start, duration and end from its sidecar
     ''' XML, sizes the trackbar to the clip and lists its segments.
     ''' </summary>
-    Private Sub btnLoad_Click_1(sender As Object, e As EventArgs) Handles btnLoad.Click
+    Private Sub btnLoad_Click(sender As Object, e As EventArgs) Handles btnLoad.Click
         If SelectedFile.Length > 0 Then
             Cursor = Cursors.WaitCursor
             Timer.Enabled = False

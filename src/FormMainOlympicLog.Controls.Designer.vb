@@ -35,7 +35,7 @@ Partial Class FormMainOlympicLog
     Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
     Friend WithEvents TabPageReport As System.Windows.Forms.TabPage
     Friend WithEvents btnReport As System.Windows.Forms.Button
-    Private WithEvents Button2 As System.Windows.Forms.Button
+    Private WithEvents btnReadCard As System.Windows.Forms.Button
     Friend WithEvents ColumnHeaderClipName As System.Windows.Forms.ColumnHeader
     Friend WithEvents rtbExtendedDescription As System.Windows.Forms.TextBox
     Friend WithEvents ButtonClear As System.Windows.Forms.Button

@@ -291,7 +291,7 @@ Partial Public Class FormMainOlympicLog
         End Try
     End Sub
 
-    Private Sub buttonPlay_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonPlay.Click
+    Private Sub buttonPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonPlay.Click
         If SelectedFile <> String.Empty Then
             Cursor = Cursors.WaitCursor
             ' The play state is kept in the button caption, which toggles between Play and Pause.
@@ -312,7 +312,7 @@ Partial Public Class FormMainOlympicLog
 
     End Sub
 
-    Private Sub buttonPause_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub buttonPause_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
     End Sub
 
@@ -324,7 +324,7 @@ Partial Public Class FormMainOlympicLog
         End If
     End Sub
 
-    Private Sub buttonFastForward_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonFastForward.Click
+    Private Sub buttonFastForward_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonFastForward.Click
         If SelectedFile <> String.Empty Then
             quickTimePlayer.Movie.Play(4)
         End If
@@ -465,7 +465,7 @@ Partial Public Class FormMainOlympicLog
         End If
     End Sub
 
-    Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSaveHoldNext.Click
+    Private Sub ButtonSaveHoldNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSaveHoldNext.Click
         If SelectedFile.Length > 0 Then
             Cursor = Cursors.WaitCursor
             If TextBoxClipName.Text = DefaultClipNameText Or TextBoxClipName.Text.Length = 0 Or txtMarkIn.Text = DefaultMarkTime Or txtMarkOut.Text = DefaultMarkTime Or cbxLocation.Text = DefaultLocation Or cbxScene.Text = DefaultScene Or cbxRecordType.Text = DefaultRecordType Or cbxEpisode.Text = DefaultEpisode Or cbxDay.Text = DefaultDay Then
@@ -547,14 +547,14 @@ Partial Public Class FormMainOlympicLog
         LoadCandidates()
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Private Sub buttonCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonCancel.Click
         If MessageBox.Show("Changes will be lost. Cancel anyway?", "Cancel changes to candidates?", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
             ' Reloading from the database discards any names edited but not saved.
             LoadCandidates()
         End If
     End Sub
 
-    Private Sub RadioButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbLocation.Click
+    Private Sub rbLocation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbLocation.Click
     End Sub
 
     ''' <summary>

@@ -112,7 +112,7 @@ Partial Class FormMainOlympicLog
         Me.Panel2 = New System.Windows.Forms.Panel()
         Me.LabelSelectDrive = New System.Windows.Forms.Label()
         Me.cbxDrives = New System.Windows.Forms.ComboBox()
-        Me.Button2 = New System.Windows.Forms.Button()
+        Me.btnReadCard = New System.Windows.Forms.Button()
         Me.ListBoxSubDirs = New System.Windows.Forms.ListBox()
         Me.ListBoxFiles = New System.Windows.Forms.ListBox()
         Me.Panel3 = New System.Windows.Forms.Panel()
@@ -169,7 +169,7 @@ Partial Class FormMainOlympicLog
         Me.cbxAllClear = New System.Windows.Forms.CheckBox()
         Me.TextBox17 = New System.Windows.Forms.TextBox()
         Me.buttonSave = New System.Windows.Forms.Button()
-        Me.Button3 = New System.Windows.Forms.Button()
+        Me.buttonCancel = New System.Windows.Forms.Button()
         Me.Panel6 = New System.Windows.Forms.Panel()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
         Me.rbLocation = New System.Windows.Forms.RadioButton()
@@ -999,7 +999,7 @@ Partial Class FormMainOlympicLog
         Me.TabPageCandidates.Controls.Add(Me.TextBoxC16)
         Me.TabPageCandidates.Controls.Add(Me.TextBox17)
         Me.TabPageCandidates.Controls.Add(Me.buttonSave)
-        Me.TabPageCandidates.Controls.Add(Me.Button3)
+        Me.TabPageCandidates.Controls.Add(Me.buttonCancel)
         Me.TabPageCandidates.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPageCandidates.UseVisualStyleBackColor = True
         Me.TabPageCandidates.Location = New System.Drawing.Point(4, 22)
@@ -1082,7 +1082,7 @@ Partial Class FormMainOlympicLog
         '
         Me.Panel2.Controls.Add(Me.LabelSelectDrive)
         Me.Panel2.Controls.Add(Me.cbxDrives)
-        Me.Panel2.Controls.Add(Me.Button2)
+        Me.Panel2.Controls.Add(Me.btnReadCard)
         Me.Panel2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Panel2.Location = New System.Drawing.Point(3, 3)
         Me.Panel2.Name = "Panel2"
@@ -1106,14 +1106,14 @@ Partial Class FormMainOlympicLog
         Me.cbxDrives.Size = New System.Drawing.Size(290, 21)
         Me.cbxDrives.TabIndex = 1
         '
-        'Button2
+        'btnReadCard
         '
-        Me.Button2.UseVisualStyleBackColor = True
-        Me.Button2.Location = New System.Drawing.Point(376, 3)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(80, 27)
-        Me.Button2.TabIndex = 2
-        Me.Button2.Text = "Read card"
+        Me.btnReadCard.UseVisualStyleBackColor = True
+        Me.btnReadCard.Location = New System.Drawing.Point(376, 3)
+        Me.btnReadCard.Name = "btnReadCard"
+        Me.btnReadCard.Size = New System.Drawing.Size(80, 27)
+        Me.btnReadCard.TabIndex = 2
+        Me.btnReadCard.Text = "Read card"
         '
         'ListBoxSubDirs
         '
@@ -1605,14 +1605,14 @@ Partial Class FormMainOlympicLog
         Me.buttonSave.TabIndex = 34
         Me.buttonSave.Text = "Save names"
         '
-        'Button3
+        'buttonCancel
         '
-        Me.Button3.UseVisualStyleBackColor = True
-        Me.Button3.Location = New System.Drawing.Point(340, 568)
-        Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(120, 27)
-        Me.Button3.TabIndex = 35
-        Me.Button3.Text = "Cancel"
+        Me.buttonCancel.UseVisualStyleBackColor = True
+        Me.buttonCancel.Location = New System.Drawing.Point(340, 568)
+        Me.buttonCancel.Name = "buttonCancel"
+        Me.buttonCancel.Size = New System.Drawing.Size(120, 27)
+        Me.buttonCancel.TabIndex = 35
+        Me.buttonCancel.Text = "Cancel"
         '
         'Panel6
         '
@@ -2152,7 +2152,7 @@ Partial Class FormMainOlympicLog
     Friend WithEvents cbx3 As System.Windows.Forms.CheckBox
     Friend WithEvents cbx2 As System.Windows.Forms.CheckBox
     Friend WithEvents cbx1 As System.Windows.Forms.CheckBox
-    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents buttonCancel As System.Windows.Forms.Button
     Friend WithEvents buttonSave As System.Windows.Forms.Button
     Friend WithEvents TextBox17 As System.Windows.Forms.TextBox
     Friend WithEvents Label10 As System.Windows.Forms.Label

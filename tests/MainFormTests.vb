@@ -33,7 +33,7 @@ Public Class MainFormTests
     Private Sub ReadCard()
         Ui.Expect(Ui.Fill("txtDiskName", "Disc one", "OK"))
         SetText("cbxDrives", card.Root)
-        Ui.Click(form, "Button2")
+        Ui.Click(form, "btnReadCard")
     End Sub
 
     ''' <summary>Reads the card, opens its clip folder and double-clicks the first clip.</summary>
@@ -109,7 +109,7 @@ Public Class MainFormTests
                    Assert.Equal("DISC-0001", stored.Rows(0)("guid"))
                    Assert.Equal("logger", stored.Rows(0)("username"))
                    Ui.Expect()
-                   Ui.Click(form, "Button2")
+                   Ui.Click(form, "btnReadCard")
                    Assert.Empty(Ui.Dialogs)
                    Assert.Equal(1, Db.Query("select * from tbldiskname").Rows.Count)
 
@@ -404,7 +404,7 @@ Public Class MainFormTests
 
                    SetText("TextBoxC3", "typed, not saved")
                    Ui.Expect(Ui.Press("Yes"))
-                   Ui.Click(form, "Button3")
+                   Ui.Click(form, "buttonCancel")
                    Assert.Equal("Cas", Text("TextBoxC3"))
 
                    Ui.Find(Of CheckBox)(form, "cbx2").Checked = True
