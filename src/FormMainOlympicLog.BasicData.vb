@@ -57,7 +57,7 @@ Partial Public Class FormMainOlympicLog
          ' Mark-out is passed before mark-in. The result goes to the inouttime column, while the
          ' duration column takes the Duration field as it stands; the two are not checked against
          ' each other here.
-         inOutTime = timeCodeInstance.substractTimeCodes(txtMarkOut.Text, txtMarkIn.Text, 25, timeCodeFormat.asTimeCode)
+         inOutTime = timeCodeInstance.substractTimeCodes(txtMarkOut.Text, txtMarkIn.Text, FramesPerSecond, timeCodeFormat.asTimeCode)
          sqlConnection = New MySqlConnection
          sqlCmd = New MySqlCommand
 

@@ -73,7 +73,7 @@ Partial Public Class FormMainOlympicLog
     Private Function InsertTimeCode() As Boolean
         If SelectedFile.Length > 0 Then
             Cursor = Cursors.WaitCursor
-            Dim InOutTime As String = timeCodeInstance.substractTimeCodes(txtMarkOut.Text, txtMarkIn.Text, 25, timeCodeFormat.asTimeCode)
+            Dim InOutTime As String = timeCodeInstance.substractTimeCodes(txtMarkOut.Text, txtMarkIn.Text, FramesPerSecond, timeCodeFormat.asTimeCode)
             ' Connect with the database
             Dim myConnection As New MySqlConnection
             Dim myCommand As New MySqlCommand

@@ -154,13 +154,12 @@ Public Class TimeCode
     ''' <param name="method"></param>
     ''' <returns></returns>
     Public Function substractTimeCodes(ByVal timeCodelast As String, ByVal timeCodefirst As String, ByVal fps As Decimal, ByVal method As timeCodeFormat) As Object
-        ' timeFirst holds timeCodelast and timeLast holds timeCodefirst. The result is last minus
-        ' first and may be negative.
-        Dim timeFirst As Integer = timeCodeToFrames(timeCodelast, fps)
-        Dim timeLast As Integer = timeCodeToFrames(timeCodefirst, fps)
+        ' The result is last minus first and may be negative.
+        Dim framesLast As Integer = timeCodeToFrames(timeCodelast, fps)
+        Dim framesFirst As Integer = timeCodeToFrames(timeCodefirst, fps)
 
         Dim result As Object = Nothing
-        Dim totalFrames As Integer = timeFirst - timeLast
+        Dim totalFrames As Integer = framesLast - framesFirst
 
         If method = timeCodeFormat.inFrames Then
             result = totalFrames
@@ -181,7 +180,7 @@ Public Class TimeCode
     ''' <param name="fps"></param>
     ''' <returns></returns>
     Public Function framesToTimeCode(ByVal nrFrames As Integer, ByVal fps As Decimal) As String
-        Dim remainingFrames, residueHH, residueMM, residueSS, frames, minutes, seconds, houres, residue As Integer
+        Dim remainingFrames, framesPerHour, framesPerMinute, framesPerSecond, frames, minutes, seconds, houres, residue As Integer
 
         'example: timecode = 61305
         'fps = 25
@@ -190,23 +189,23 @@ Public Class TimeCode
 
         ' These are Integer, so with a non-whole fps each rate is rounded when stored and the
         ' split uses the rounded values.
-        residueHH = 3600 * fps                                       '90000
-        residueMM = 60 * fps                                         '1500
-        residueSS = 1 * fps                                          '25
+        framesPerHour = 3600 * fps                                       '90000
+        framesPerMinute = 60 * fps                                         '1500
+        framesPerSecond = 1 * fps                                          '25
 
 
         'calculating houres
-        remainingFrames = nrFrames Mod residueHH                            '61305 mod 90000 = 61305          61305-0=61305    
-        houres = (nrFrames - remainingFrames) / residueHH                   '0
-        remainingFrames = nrFrames - houres * residueHH
+        remainingFrames = nrFrames Mod framesPerHour                            '61305 mod 90000 = 61305          61305-0=61305    
+        houres = (nrFrames - remainingFrames) / framesPerHour                   '0
+        remainingFrames = nrFrames - houres * framesPerHour
 
 
 
 
         'calculating minutes
         residue = remainingFrames Mod (60 * fps)                            '1530
-        minutes = (remainingFrames - residue) / residueMM                   '39    
-        remainingFrames = remainingFrames - minutes * residueMM
+        minutes = (remainingFrames - residue) / framesPerMinute                   '39    
+        remainingFrames = remainingFrames - minutes * framesPerMinute
 
         'calculating seconds
         frames = remainingFrames Mod fps
