@@ -241,15 +241,15 @@ Public Class AMA
 
     Private Sub InsertDiskName(ByVal diskGUID As String, ByVal diskName As String, ByVal userName As String)
         Dim sqlCommand As MySqlCommand
-        Dim sqlLocationInsert As String
+        Dim sqlDiskNameInsert As String
         Dim databaseConnection As MySqlConnection
-        sqlLocationInsert = "insert into tblDiskName(DiskName, GUID, UserName) values(@diskName, @guid, @userName)"
+        sqlDiskNameInsert = "insert into tblDiskName(DiskName, GUID, UserName) values(@diskName, @guid, @userName)"
 
         sqlCommand = New MySqlCommand
         databaseConnection = New MySqlConnection
         sqlCommand.Connection = databaseConnection
         databaseConnection.ConnectionString = DatabaseConnectionString
-        sqlCommand.CommandText = sqlLocationInsert
+        sqlCommand.CommandText = sqlDiskNameInsert
         sqlCommand.Parameters.AddWithValue("@diskName", diskName)
         sqlCommand.Parameters.AddWithValue("@guid", diskGUID)
         sqlCommand.Parameters.AddWithValue("@userName", userName)

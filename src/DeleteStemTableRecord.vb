@@ -6,23 +6,23 @@ Public Class DeleteStemTableRecord
     ''' and nothing is deleted.
     ''' </summary>
     Public Sub Delete(ByVal selectedTable As StemTable, ByVal databaseConnectionString As String, ByVal value As String)
-        Dim sqlUserDelete As String = String.Empty
+        Dim sqlDelete As String = String.Empty
         Dim parameterValue As String = value
         If selectedTable = StemTable.User Then
-            sqlUserDelete = "delete from tblUsers where username = @value"
+            sqlDelete = "delete from tblUsers where username = @value"
             ' Only user names are trimmed before matching; the other tables need the value exactly
             ' as stored.
             parameterValue = value.Trim
         ElseIf selectedTable = StemTable.Scene Then
-            sqlUserDelete = "delete from tblScene where SceneDescription = @value"
+            sqlDelete = "delete from tblScene where SceneDescription = @value"
         ElseIf selectedTable = StemTable.RecordType Then
-            sqlUserDelete = "delete from tblRecordtype where Recordtype = @value"
+            sqlDelete = "delete from tblRecordtype where Recordtype = @value"
         ElseIf selectedTable = StemTable.Episode Then
-            sqlUserDelete = "delete from tblEpisode where Episode = @value"
+            sqlDelete = "delete from tblEpisode where Episode = @value"
         ElseIf selectedTable = StemTable.ShootingDay Then
-            sqlUserDelete = "delete from tblDaynumber where Daynumber = @value"
+            sqlDelete = "delete from tblDaynumber where Daynumber = @value"
         ElseIf selectedTable = StemTable.Location Then
-            sqlUserDelete = "delete from tblLocation where location = @value"
+            sqlDelete = "delete from tblLocation where location = @value"
         End If
 
         Dim sqlCommand As MySqlCommand
@@ -32,7 +32,7 @@ Public Class DeleteStemTableRecord
         databaseConnection = New MySqlConnection
         sqlCommand.Connection = databaseConnection
         databaseConnection.ConnectionString = databaseConnectionString
-        sqlCommand.CommandText = sqlUserDelete
+        sqlCommand.CommandText = sqlDelete
         ' Every row equal to the value is removed, so duplicates go together.
         sqlCommand.Parameters.AddWithValue("@value", parameterValue)
         Try

@@ -337,7 +337,6 @@ Partial Public Class FormMainOlympicLog
          ListBoxStemTables.Items.Clear()
          sqlConn.ConnectionString = DatabaseConnectionString
          Dim adapter As New MySqlDataAdapter("SELECT Location from tblLocation order by Location asc", sqlConn)
-         Dim builder As New MySqlCommandBuilder(adapter)
          Dim datatable As DataTable = New DataTable
          adapter.Fill(datatable)
          ' An empty lookup table leaves the list box empty. SetStemTableButtons then disables
@@ -373,7 +372,6 @@ Partial Public Class FormMainOlympicLog
          ListBoxStemTables.Items.Clear()
          sqlConn.ConnectionString = DatabaseConnectionString
          Dim adapter As New MySqlDataAdapter("SELECT SceneDescription from tblScene order by SceneDescription asc", sqlConn)
-         Dim builder As New MySqlCommandBuilder(adapter)
          Dim datatable As DataTable = New DataTable
          adapter.Fill(datatable)
 
@@ -400,7 +398,6 @@ Partial Public Class FormMainOlympicLog
          ListBoxStemTables.Items.Clear()
          sqlConn.ConnectionString = DatabaseConnectionString
          Dim adapter As New MySqlDataAdapter("SELECT RecordType from tblRecordType order by RecordType asc", sqlConn)
-         Dim builder As New MySqlCommandBuilder(adapter)
          Dim datatable As DataTable = New DataTable
          adapter.Fill(datatable)
 
@@ -445,7 +442,6 @@ Partial Public Class FormMainOlympicLog
          ' ignores case when no other column differs only by case, so renames must keep the two
          ' spellings equal apart from case. The same holds for daynumber in rbDay_CheckedChanged.
          Dim adapter As New MySqlDataAdapter("SELECT episode from tblEpisode order by Episode asc", sqlConn)
-         Dim builder As New MySqlCommandBuilder(adapter)
          Dim datatable As DataTable = New DataTable
          adapter.Fill(datatable)
 
@@ -472,7 +468,6 @@ Partial Public Class FormMainOlympicLog
          ListBoxStemTables.Items.Clear()
          sqlConn.ConnectionString = DatabaseConnectionString
          Dim adapter As New MySqlDataAdapter("SELECT daynumber from tblDayNumber order by Daynumber asc", sqlConn)
-         Dim builder As New MySqlCommandBuilder(adapter)
          Dim datatable As DataTable = New DataTable
          adapter.Fill(datatable)
 
@@ -499,7 +494,6 @@ Partial Public Class FormMainOlympicLog
          ListBoxStemTables.Items.Clear()
          sqlConn.ConnectionString = DatabaseConnectionString
          Dim adapter As New MySqlDataAdapter("SELECT username from tblusers order by username asc", sqlConn)
-         Dim builder As New MySqlCommandBuilder(adapter)
          Dim datatable As DataTable = New DataTable
          adapter.Fill(datatable)
 

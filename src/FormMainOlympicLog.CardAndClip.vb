@@ -84,21 +84,18 @@ Public Partial Class FormMainOlympicLog
 
         Try
             Dim image As Bitmap
-            Dim graphics As Drawing.Graphics
             Dim tempThumbFileName As String = Path.Combine(mxfSingleton.TempDir, "tempThumb.bmp")
-            If (File.Exists(Path.Combine(mxfSingleton.TempDir, tempThumbFileName))) Then
-                File.Delete(Path.Combine(mxfSingleton.TempDir, tempThumbFileName))
+            If (File.Exists(tempThumbFileName)) Then
+                File.Delete(tempThumbFileName)
             End If
 
-            graphics = Me.CreateGraphics
             image = New Bitmap(quickTimePlayer.Width, quickTimePlayer.Height)
             quickTimePlayer.DrawToBitmap(image, New Rectangle(0, 0, quickTimePlayer.Width, quickTimePlayer.Height))
-            image.Save(Path.Combine(mxfSingleton.TempDir, tempThumbFileName))
+            image.Save(tempThumbFileName)
 
             Using ms As New MemoryStream()
                 image.Save(ms, System.Drawing.Imaging.ImageFormat.Png)
                 image.Dispose()
-                graphics.Dispose()
                 Return ms.ToArray()
             End Using
 

@@ -267,8 +267,6 @@ Partial Public Class FormMainOlympicLog
             connection.ConnectionString = DatabaseConnectionString
             ' Select all record types to add to the combobox
             Dim adapter As New MySqlDataAdapter("SELECT RecordType from tblRecordType order by RecordType asc", connection)
-            ' Use command builder to execute query and return data
-            Dim builder As New MySqlCommandBuilder(adapter)
             ' Create data table
             Dim dataTable As New DataTable
             ' Fill opens and closes the connection itself. An empty table leaves only the default

@@ -72,13 +72,12 @@ Public Class FrmReport
             With connection
                 .ConnectionString = DatabaseConnectionString
 
-                Dim command As New MySqlDataAdapter("SELECT episode from tblEpisode order by episode asc", connection)
-                Dim x As New MySqlCommandBuilder(command)
+                Dim adapter As New MySqlDataAdapter("SELECT episode from tblEpisode order by episode asc", connection)
 
                 Dim episodeTable As New DataTable
                 ' The adapter opens and closes the connection itself around Fill; the Close in
                 ' Finally covers the failure path.
-                command.Fill(episodeTable)
+                adapter.Fill(episodeTable)
 
                 If episodeTable.Rows.Count > 0 Then
                     For i = 0 To episodeTable.Rows.Count - 1
@@ -222,11 +221,10 @@ Public Class FrmReport
         Try
             With connection
                 .ConnectionString = DatabaseConnectionString
-                Dim command As New MySqlDataAdapter("SELECT distinct clipname from tblspotinfo order by clipname asc", connection)
-                Dim x As New MySqlCommandBuilder(command)
+                Dim adapter As New MySqlDataAdapter("SELECT distinct clipname from tblspotinfo order by clipname asc", connection)
 
                 Dim clipNameTable As New DataTable
-                command.Fill(clipNameTable)
+                adapter.Fill(clipNameTable)
 
                 If clipNameTable.Rows.Count > 0 Then
                     For i = 0 To clipNameTable.Rows.Count - 1
@@ -251,11 +249,10 @@ Public Class FrmReport
             With connection
                 .ConnectionString = DatabaseConnectionString
 
-                Dim command As New MySqlDataAdapter("SELECT distinct StickerDiskname from tblspotinfo order by StickerDiskname asc", connection)
-                Dim x As New MySqlCommandBuilder(command)
+                Dim adapter As New MySqlDataAdapter("SELECT distinct StickerDiskname from tblspotinfo order by StickerDiskname asc", connection)
 
                 Dim diskTable As New DataTable
-                command.Fill(diskTable)
+                adapter.Fill(diskTable)
 
                 If diskTable.Rows.Count > 0 Then
                     For i = 0 To diskTable.Rows.Count - 1
@@ -279,11 +276,10 @@ Public Class FrmReport
         Try
             With connection
                 .ConnectionString = DatabaseConnectionString
-                Dim command As New MySqlDataAdapter("SELECT distinct disktype from tblspotinfo order by disktype asc", connection)
-                Dim x As New MySqlCommandBuilder(command)
+                Dim adapter As New MySqlDataAdapter("SELECT distinct disktype from tblspotinfo order by disktype asc", connection)
 
                 Dim diskTypeTable As New DataTable
-                command.Fill(diskTypeTable)
+                adapter.Fill(diskTypeTable)
 
                 If diskTypeTable.Rows.Count > 0 Then
                     For i = 0 To diskTypeTable.Rows.Count - 1
@@ -308,11 +304,10 @@ Public Class FrmReport
             With connection
                 .ConnectionString = DatabaseConnectionString
 
-                Dim command As New MySqlDataAdapter("SELECT RecordType from tblRecordType order by RecordType asc", connection)
-                Dim x As New MySqlCommandBuilder(command)
+                Dim adapter As New MySqlDataAdapter("SELECT RecordType from tblRecordType order by RecordType asc", connection)
 
                 Dim recordTypeTable As New DataTable
-                command.Fill(recordTypeTable)
+                adapter.Fill(recordTypeTable)
 
                 If recordTypeTable.Rows.Count > 0 Then
                     For i = 0 To recordTypeTable.Rows.Count - 1
@@ -337,11 +332,10 @@ Public Class FrmReport
             With connection
                 .ConnectionString = DatabaseConnectionString
 
-                Dim command As New MySqlDataAdapter("SELECT Location from tblLocation order by Location asc", connection)
-                Dim x As New MySqlCommandBuilder(command)
+                Dim adapter As New MySqlDataAdapter("SELECT Location from tblLocation order by Location asc", connection)
 
                 Dim locationTable As New DataTable
-                command.Fill(locationTable)
+                adapter.Fill(locationTable)
 
                 If locationTable.Rows.Count > 0 Then
                     For i = 0 To locationTable.Rows.Count - 1
@@ -366,18 +360,17 @@ Public Class FrmReport
         Try
             With connection
                 .ConnectionString = DatabaseConnectionString
-                Dim command As New MySqlDataAdapter("SELECT Candidatename, candidateIndex from tblCandidates order by candidateIndex asc", connection)
-                Dim x As New MySqlCommandBuilder(command)
+                Dim adapter As New MySqlDataAdapter("SELECT Candidatename, candidateIndex from tblCandidates order by candidateIndex asc", connection)
 
-                Dim locationTable As New DataTable
-                command.Fill(locationTable)
+                Dim candidateTable As New DataTable
+                adapter.Fill(candidateTable)
 
-                If locationTable.Rows.Count > 0 Then
-                    For i = 0 To locationTable.Rows.Count - 1
+                If candidateTable.Rows.Count > 0 Then
+                    For i = 0 To candidateTable.Rows.Count - 1
                         ' Blank candidate names are not added to the list.
-                        If locationTable.Rows(i)("Candidatename").ToString.Length > 0 Then
-                            Me.CheckedListBox.Items.Add(locationTable.Rows(i)("Candidatename"), False)
-                            candidateIndexes.Add(CInt(locationTable.Rows(i)("candidateIndex")))
+                        If candidateTable.Rows(i)("Candidatename").ToString.Length > 0 Then
+                            Me.CheckedListBox.Items.Add(candidateTable.Rows(i)("Candidatename"), False)
+                            candidateIndexes.Add(CInt(candidateTable.Rows(i)("candidateIndex")))
                         End If
                     Next
                 End If
@@ -402,15 +395,14 @@ Public Class FrmReport
         Try
             With connection
                 .ConnectionString = DatabaseConnectionString
-                Dim command As New MySqlDataAdapter("SELECT daynumber from tbldaynumber order by daynumber asc", connection)
-                Dim x As New MySqlCommandBuilder(command)
+                Dim adapter As New MySqlDataAdapter("SELECT daynumber from tbldaynumber order by daynumber asc", connection)
 
-                Dim episodeTable As New DataTable
-                command.Fill(episodeTable)
+                Dim dayTable As New DataTable
+                adapter.Fill(dayTable)
 
-                If episodeTable.Rows.Count > 0 Then
-                    For i = 0 To episodeTable.Rows.Count - 1
-                        Me.ComboBoxDay.Items.Add(episodeTable.Rows(i)("daynumber"))
+                If dayTable.Rows.Count > 0 Then
+                    For i = 0 To dayTable.Rows.Count - 1
+                        Me.ComboBoxDay.Items.Add(dayTable.Rows(i)("daynumber"))
                     Next
                 End If
             End With
@@ -431,11 +423,10 @@ Public Class FrmReport
             With connection
                 .ConnectionString = DatabaseConnectionString
 
-                Dim command As New MySqlDataAdapter("SELECT SceneDescription from tblScene order by SceneDescription asc", connection)
-                Dim x As New MySqlCommandBuilder(command)
+                Dim adapter As New MySqlDataAdapter("SELECT SceneDescription from tblScene order by SceneDescription asc", connection)
 
                 Dim table As New DataTable
-                command.Fill(table)
+                adapter.Fill(table)
 
                 If table.Rows.Count > 0 Then
                     For i = 0 To table.Rows.Count - 1
@@ -471,19 +462,19 @@ Public Class FrmReport
 
     Private Sub RefreshDataset()
 
-        Dim strClip As String = String.Empty
+        Dim clipNameFilter As String = String.Empty
         Dim strSQL As String
-        Dim strDiskName As String = String.Empty
-        Dim strDiskType As String = String.Empty
+        Dim diskNameFilter As String = String.Empty
+        Dim diskTypeFilter As String = String.Empty
 
-        Dim strTime As String = String.Empty
-        Dim timeIN As String = String.Empty
-        Dim timeINDays As String = String.Empty
-        Dim timeLocation As String = String.Empty
-        Dim timeScene As String = String.Empty
-        Dim timeEpisode As String = String.Empty
-        Dim timeDay As String = String.Empty
-        Dim timeRecordType As String = String.Empty
+        Dim searchFilter As String = String.Empty
+        Dim timeCodeFilter As String = String.Empty
+        Dim candidateFilter As String = String.Empty
+        Dim locationFilter As String = String.Empty
+        Dim sceneFilter As String = String.Empty
+        Dim episodeFilter As String = String.Empty
+        Dim dayFilter As String = String.Empty
+        Dim recordTypeFilter As String = String.Empty
         Dim queryParameters As New List(Of MySqlParameter)
 
         ' Rows and columns are both cleared so Fill rebuilds the schema from the select list.
@@ -507,51 +498,51 @@ Public Class FrmReport
                 If isChecked = CheckState.Checked Then
                     ' Each checked candidate adds a condition, so all checked candidates must be
                     ' 'Ja' on the same record.
-                    timeINDays = timeINDays & " AND kandidaat" & candidateIndexes(indexCandidate) & " = '" & "Ja" & "'"
+                    candidateFilter = candidateFilter & " AND kandidaat" & candidateIndexes(indexCandidate) & " = '" & "Ja" & "'"
                 End If
 
             Next
             If cbxSelectOnTimeCode.Checked Then
                 ' From and until are both inclusive and are compared against TimeStart.
-                timeIN = " and (timestart >= @timeFrom )" & " and (timestart <= @timeUntil )"
+                timeCodeFilter = " and (timestart >= @timeFrom )" & " and (timestart <= @timeUntil )"
                 queryParameters.Add(New MySqlParameter("@timeFrom", Me.MTextBoxFromTimeCode.Text))
                 queryParameters.Add(New MySqlParameter("@timeUntil", Me.MTextBoxUntilTimeCode.Text))
             End If
             If Me.cbxLocation.Checked Then
-                timeLocation = " and location = @location "
+                locationFilter = " and location = @location "
                 ' The filter uses the combo text, so a typed value that is not in the list is also
                 ' searched for.
                 queryParameters.Add(New MySqlParameter("@location", Me.ComboBoxLocation.Text))
             End If
             If Me.cbxScene.Checked Then
-                timeScene = " and scenedescription = @scene "
+                sceneFilter = " and scenedescription = @scene "
                 queryParameters.Add(New MySqlParameter("@scene", Me.ComboBoxScene.Text))
             End If
             If Me.cbxEpisode.Checked Then
-                timeEpisode = " and episode = @episode "
+                episodeFilter = " and episode = @episode "
                 queryParameters.Add(New MySqlParameter("@episode", Me.ComboBoxEpisode.Text))
             End If
             If Me.cbxDay.Checked Then
-                timeDay = " and shootingday = @shootingDay "
+                dayFilter = " and shootingday = @shootingDay "
                 queryParameters.Add(New MySqlParameter("@shootingDay", Me.ComboBoxDay.Text))
             End If
             If Me.cbxRecordType.Checked Then
-                timeRecordType = " and recordtype = @recordType "
+                recordTypeFilter = " and recordtype = @recordType "
                 queryParameters.Add(New MySqlParameter("@recordType", Me.ComboBoxRecordType.Text))
             End If
 
             If Me.checkboxClipName.Checked Then
-                strClip = " and clipname = @clipName "
+                clipNameFilter = " and clipname = @clipName "
                 queryParameters.Add(New MySqlParameter("@clipName", Me.cbxClipName.Text))
             End If
 
             If Me.CheckBoxDiskName.Checked Then
-                strDiskName = " and stickerdiskname = @diskName "
+                diskNameFilter = " and stickerdiskname = @diskName "
                 queryParameters.Add(New MySqlParameter("@diskName", Me.cbxDiskName.Text))
             End If
 
             If Me.CheckBoxDiskType.Checked Then
-                strDiskType = " and disktype = @diskType "
+                diskTypeFilter = " and disktype = @diskType "
                 queryParameters.Add(New MySqlParameter("@diskType", Me.cbxDiskType.Text))
             End If
 
@@ -562,15 +553,15 @@ Public Class FrmReport
                 ' For example, "boat, sunset" gives @search0 = %boat% and @search1 = %sunset%. A
                 ' trailing comma adds a %% term, which matches any non-null description.
                 If TextboxSearch.Text.Trim.IndexOf(",") > -1 Then
-                    strTime = " and  "
+                    searchFilter = " and  "
                     Dim splitted = TextboxSearch.Text.Trim.Split(CChar(","))
                     For i = 0 To splitted.Count - 1
-                        If i > 0 Then strTime = strTime & " and "
-                        strTime = strTime & " (extendeddescription like @search" & i & ")"
+                        If i > 0 Then searchFilter = searchFilter & " and "
+                        searchFilter = searchFilter & " (extendeddescription like @search" & i & ")"
                         queryParameters.Add(New MySqlParameter("@search" & i, "%" & splitted(i).Trim & "%"))
                     Next
                 Else
-                    strTime = " and (extendeddescription like @search) "
+                    searchFilter = " and (extendeddescription like @search) "
                     queryParameters.Add(New MySqlParameter("@search", "%" & TextboxSearch.Text.Trim & "%"))
                 End If
             End If
@@ -579,16 +570,16 @@ Public Class FrmReport
             ' "(id > 0)" anchors the WHERE clause, so every optional filter can start with "and"
             ' whatever combination is active. Filters compare the raw column names, while the
             ' select list renames Scenedescription and ShootingDay to Scene and Day.
-            strSQL = "select " & values & " from tblSpotInfo where (id > 0) " & strTime & timeIN & strClip & timeDay & timeRecordType & timeLocation & timeScene & timeEpisode & timeINDays & strDiskName & strDiskType & " order by id asc"
+            strSQL = "select " & values & " from tblSpotInfo where (id > 0) " & searchFilter & timeCodeFilter & clipNameFilter & dayFilter & recordTypeFilter & locationFilter & sceneFilter & episodeFilter & candidateFilter & diskNameFilter & diskTypeFilter & " order by id asc"
 
             connection = New MySqlConnection(DatabaseConnectionString)
             connection.Open()
 
-            Dim command As New MySqlDataAdapter(strSQL, connection)
+            Dim adapter As New MySqlDataAdapter(strSQL, connection)
             ' All user values go in as parameters; only fixed SQL fragments are concatenated into
             ' strSQL.
-            command.SelectCommand.Parameters.AddRange(queryParameters.ToArray())
-            command.Fill(dataTableReport)
+            adapter.SelectCommand.Parameters.AddRange(queryParameters.ToArray())
+            adapter.Fill(dataTableReport)
             ' Called before IsSelected is added; the buttons depend only on the row count.
             EnableButtons()
             ' IsSelected is added after Fill because it is not a database column. Export and
