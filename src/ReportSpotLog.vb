@@ -34,17 +34,17 @@ Public Class ReportSpotLog
             Dim borderPen As New PdfPen(PdfBrushes.DarkBlue)
             borderPen.Width = 0
 
-            'Creating normal cell style 
-            Dim normalCellStyle As New PdfCellStyle()
-            normalCellStyle.Font = font
-            normalCellStyle.BackgroundBrush = New PdfSolidBrush(New PdfColor(192, 201, 219))
-            normalCellStyle.BorderPen = borderPen
-
+            'Creating alternate and default cell styles
             Dim alternateCellStyle As New PdfCellStyle()
             alternateCellStyle.Font = font
-            alternateCellStyle.BackgroundBrush = PdfBrushes.White
+            alternateCellStyle.BackgroundBrush = New PdfSolidBrush(New PdfColor(192, 201, 219))
             alternateCellStyle.BorderPen = borderPen
-            alternateCellStyle.StringFormat = New PdfStringFormat(PdfTextAlignment.Left, PdfVerticalAlignment.Middle)
+
+            Dim defaultCellStyle As New PdfCellStyle()
+            defaultCellStyle.Font = font
+            defaultCellStyle.BackgroundBrush = PdfBrushes.White
+            defaultCellStyle.BorderPen = borderPen
+            defaultCellStyle.StringFormat = New PdfStringFormat(PdfTextAlignment.Left, PdfVerticalAlignment.Middle)
 
 
             'Creating Header Style.
@@ -53,10 +53,10 @@ Public Class ReportSpotLog
             headerStyle.BackgroundBrush = New PdfSolidBrush(Color.FromArgb(33, 67, 126))
             headerStyle.StringFormat = New PdfStringFormat(PdfTextAlignment.Center, PdfVerticalAlignment.Middle)
 
-            'Applying header, normal and alternate styles.
-            lightTable.Style.AlternateStyle = normalCellStyle
+            'Applying header, default and alternate styles.
+            lightTable.Style.AlternateStyle = alternateCellStyle
             ' The white style is the default and the shaded style marks alternate rows.
-            lightTable.Style.DefaultStyle = alternateCellStyle
+            lightTable.Style.DefaultStyle = defaultCellStyle
             lightTable.Style.HeaderStyle = headerStyle
             lightTable.Style.ShowHeader = True
             lightTable.Style.RepeatHeader = True
@@ -82,24 +82,24 @@ Public Class ReportSpotLog
                 ' Each pass replaces the same document-wide top template.
                 AddHeader(doc, "MXF Spotter log", String.Format("Print date: {0}", DateTime.Now.ToString("d")))
 
-                Dim dt2 As New DataTable()
-                dt2.Columns.Add("ClipName")
-                dt2.Columns.Add("FileName")
-                dt2.Columns.Add("Stickerdiskname")
+                Dim clipTable As New DataTable()
+                clipTable.Columns.Add("ClipName")
+                clipTable.Columns.Add("FileName")
+                clipTable.Columns.Add("Stickerdiskname")
 
                 Dim dr As DataRow
 
-                dr = dt2.NewRow
+                dr = clipTable.NewRow
                 dr("ClipName") = dt.Rows(i)("ClipName")
                 dr("FileName") = dt.Rows(i)("FileName")
                 ' DataTable column lookup by name ignores case when the match is unique, so
                 ' "StickerDiskname" resolves to "Stickerdiskname".
                 dr("StickerDiskname") = dt.Rows(i)("StickerDiskname")
 
-                dt2.Rows.Add(dr)
+                clipTable.Rows.Add(dr)
 
 
-                lightTable.DataSource = dt2
+                lightTable.DataSource = clipTable
                 ' This is set back on each pass because the description draw below turns the
                 ' header off.
                 lightTable.Style.ShowHeader = True
@@ -108,12 +108,12 @@ Public Class ReportSpotLog
                 result = lightTable.Draw(page, New PointF(0, 10), format)
 
 
-                Dim dt3 As New DataTable()
-                dt3.Columns.Add("ExtendedDescription")
-                Dim or3 As Object() = {dt.Rows(i)("ExtendedDescription")}
-                dt3.Rows.Add(or3)
+                Dim descriptionTable As New DataTable()
+                descriptionTable.Columns.Add("ExtendedDescription")
+                Dim descriptionRow As Object() = {dt.Rows(i)("ExtendedDescription")}
+                descriptionTable.Rows.Add(descriptionRow)
 
-                lightTable.DataSource = dt3
+                lightTable.DataSource = descriptionTable
                 lightTable.Style.ShowHeader = False
 
                 ' Drawing on result.Page at result.Bounds.Bottom puts the description directly
