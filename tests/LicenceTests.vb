@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Threading
 Imports OlympicLog
 
-''' <summary>The licence window's jobs, against the licence service stand-in; no key is made anywhere.</summary>
+''' <summary>The licence window, against the licence service stand-in; no key is made anywhere.</summary>
 Public Class LicenceTests
     Implements IDisposable
 

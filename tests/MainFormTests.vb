@@ -1,7 +1,7 @@
 Imports System.IO
 Imports OlympicLog
 
-''' <summary>The main window's jobs, driven as a user does on a card in a temporary folder.</summary>
+''' <summary>The main window, driven as a user drives it, on a card in a temporary folder.</summary>
 Public Class MainFormTests
     Implements IDisposable
 
