@@ -202,10 +202,10 @@ Public Class AvidALECreator
     ''' method. A later first timecode gives a negative difference, passed on unchanged.
     ''' </summary>
     Public Function substractTimeCodes(ByVal timeCodelast As String, ByVal timeCodefirst As String, ByVal fps As Decimal, ByVal method As OlympicLog.timeCodeFormat)
-        Dim nrOfFramesB As Integer = timeCodeToFrames(timeCodelast, fps)
-        Dim nrOfFramesS As Integer = timeCodeToFrames(timeCodefirst, fps)
+        Dim framesLast As Integer = timeCodeToFrames(timeCodelast, fps)
+        Dim framesFirst As Integer = timeCodeToFrames(timeCodefirst, fps)
         Dim result As Object
-        Dim nrOfFramesResult As Integer = nrOfFramesB - nrOfFramesS
+        Dim nrOfFramesResult As Integer = framesLast - framesFirst
         If method = timeCodeFormat.inFrames Then
             'return result as number of frames
             result = nrOfFramesResult
@@ -245,15 +245,14 @@ Public Class AvidALECreator
         ' Integer conversion does not round. Hours are not wrapped at 24.
         Dim h As Integer = (nrFrames - nrofFramesRemaining) / framesPerHour
         nrofFramesRemaining = nrFrames - (h * framesPerHour)
-        Dim hFrames As Integer = nrofFramesRemaining Mod (60 * fps)
-        Dim m As Integer = (nrofFramesRemaining - hFrames) / framesPerMinute
+        Dim framesInMinute As Integer = nrofFramesRemaining Mod (60 * fps)
+        Dim m As Integer = (nrofFramesRemaining - framesInMinute) / framesPerMinute
         nrofFramesRemaining = nrofFramesRemaining - (m * framesPerMinute)
-        ' s holds the frames and f the seconds, and the return writes f before s, so the output is
-        ' hh:mm:ss:ff; 248 frames at 25 fps give "00:00:09:23".
-        Dim s As Integer = nrofFramesRemaining Mod fps
-        Dim f As Integer = (nrofFramesRemaining - s) / fps
+        ' The output is hh:mm:ss:ff; 248 frames at 25 fps give "00:00:09:23".
+        Dim f As Integer = nrofFramesRemaining Mod fps
+        Dim s As Integer = (nrofFramesRemaining - f) / fps
 
-        Return correctFormat(h.ToString()) + ":" + correctFormat(m.ToString()) + ":" + correctFormat(f.ToString()) + ":" + correctFormat(s.ToString())
+        Return correctFormat(h.ToString()) + ":" + correctFormat(m.ToString()) + ":" + correctFormat(s.ToString()) + ":" + correctFormat(f.ToString())
 
     End Function
 
