@@ -254,39 +254,7 @@ Partial Public Class FormMainOlympicLog
     End Function
 
     Private Sub LoadRecordType()
-        ' Adds all records to the combobox
-        Cursor = Cursors.WaitCursor
-        cbxRecordType.Items.Clear()
-        ' The default entry is added first so that index 0 means nothing chosen. The save handlers
-        ' compare against DefaultRecordType, and the reset after a save selects index 0.
-        cbxRecordType.Items.Add(DefaultRecordType)
-
-        ' Instantiate the connection
-        Dim connection As New MySqlConnection
-        Try
-            connection.ConnectionString = DatabaseConnectionString
-            ' Select all record types to add to the combobox
-            Dim adapter As New MySqlDataAdapter("SELECT RecordType from tblRecordType order by RecordType asc", connection)
-            ' Create data table
-            Dim dataTable As New DataTable
-            ' Fill opens and closes the connection itself. An empty table leaves only the default
-            ' entry.
-            adapter.Fill(dataTable)
-
-            If dataTable.Rows.Count > 0 Then
-                For Index As Integer = 0 To (dataTable.Rows.Count - 1)
-                    cbxRecordType.Items.Add(dataTable.Rows(Index)("RecordType"))
-                Next
-            End If
-
-        Catch ex As SystemException
-            MessageBox.Show(ex.Message)
-        Catch ex As Exception
-            MessageBox.Show(ex.Message)
-        Finally
-            connection.Close()
-            Cursor = Cursors.Default
-        End Try
+        FillLookupList(cbxRecordType, DefaultRecordType, "SELECT RecordType from tblRecordType order by RecordType asc", "RecordType")
     End Sub
 
     Private Sub buttonPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonPlay.Click
@@ -572,8 +540,9 @@ Partial Public Class FormMainOlympicLog
     End Sub
 
     ''' <summary>
-    ''' Fills one of the lookup combo boxes from its table, with the default entry first, as
-    ''' LoadRecordType does.
+    ''' Fills one of the lookup combo boxes from its table. The default entry is added first so
+    ''' that index 0 means nothing chosen: the save handlers compare against the default texts, and
+    ''' the reset after a save selects index 0. An empty table leaves only the default entry.
     ''' </summary>
     Private Sub FillLookupList(ByVal comboBox As ComboBox, ByVal defaultText As String, ByVal query As String, ByVal column As String)
         Cursor = Cursors.WaitCursor

@@ -612,8 +612,6 @@ Public Class FrmReport
             If dataTableReport.Rows.Count > 0 Then
                 DataGrid.DataSource = Me.dataTableReport
             End If
-
-            connection.Close()
         Catch ex As Exception
             ' The table was emptied above, so export and print are switched off with the error.
             EnableButtons()
